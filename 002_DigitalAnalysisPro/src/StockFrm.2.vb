@@ -1,0 +1,6 @@
+Partial Public Class StockFrm
+
+    Inherits System.Windows.Forms.Form
+
+
+End Class
