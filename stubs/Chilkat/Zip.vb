@@ -1,0 +1,3 @@
+' Stand-in for the Chilkat zip component (placeholder until it lands).
+Namespace Chilkat
+End Namespace
