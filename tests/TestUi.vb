@@ -16,11 +16,14 @@ Public Module TestUi
         End Get
     End Property
 
-    ''' <summary>Copies files from tests/data into the program's folder.</summary>
+    ''' <summary>Copies files from tests/data, or else from the program's output (the files that
+    ''' ship with it), into the program's folder.</summary>
     Public Sub Place(ParamArray names() As String)
-        Dim source = Path.Combine(Path.GetDirectoryName(GetType(TestUi).Assembly.Location), "data")
+        Dim output = Path.GetDirectoryName(GetType(TestUi).Assembly.Location)
         For Each name In names
-            File.Copy(Path.Combine(source, name), Path.Combine(AppDir, name), True)
+            Dim source = Path.Combine(output, "data", name)
+            If Not File.Exists(source) Then source = Path.Combine(output, name)
+            File.Copy(source, Path.Combine(AppDir, name), True)
         Next
     End Sub
 
