@@ -39,7 +39,7 @@ Namespace XtraEditors
         Public Sub New()
             ' The helper must exist before UpdateSkinPainter runs. GetAllowSkin and
             ' CreateFormBorderPainter read LookAndFeel, which comes from Helper.
-            _helper = New ControlHelper(Me, True)
+            If _helper Is Nothing Then _helper = New ControlHelper(Me, True)
             UpdateSkinPainter()
         End Sub
 
@@ -130,6 +130,8 @@ Namespace XtraEditors
         End Sub
         Protected ReadOnly Property Helper() As ControlHelper
             Get
+                ' Mono's Form constructor reads Font before Sub New runs, so the first read makes the helper.
+                If _helper Is Nothing Then _helper = New ControlHelper(Me, True)
                 Return _helper
             End Get
         End Property

@@ -170,6 +170,36 @@ Namespace DevExpress.Utils
             OnChanged()
         End Sub
 
+        ''' <summary>Size of text in this font and text layout; width 0 means no width limit.</summary>
+        Public Function CalcTextSize(ByVal cache As Drawing.GraphicsCache, ByVal text As String, ByVal width As Integer) As SizeF
+            Using format As StringFormat = CreateStringFormat()
+                If width > 0 Then Return cache.Graphics.MeasureString(text, Font, width, format)
+                Return cache.Graphics.MeasureString(text, Font, PointF.Empty, format)
+            End Using
+        End Function
+
+        ''' <summary>Draws text in bounds with this font, fore colour and text layout.</summary>
+        Public Sub DrawString(ByVal cache As Drawing.GraphicsCache, ByVal text As String, ByVal bounds As Rectangle)
+            If String.IsNullOrEmpty(text) Then Return
+            Using format As StringFormat = CreateStringFormat()
+                cache.Graphics.DrawString(text, Font, cache.GetSolidBrush(If(_foreColor.IsEmpty, SystemColors.ControlText, _foreColor)), bounds, format)
+            End Using
+        End Sub
+
+        Private Function CreateStringFormat() As StringFormat
+            Dim format As New StringFormat
+            If TextOptions.WordWrap = WordWrap.NoWrap Then format.FormatFlags = StringFormatFlags.NoWrap
+            Select Case TextOptions.HAlignment
+                Case HorzAlignment.Center : format.Alignment = StringAlignment.Center
+                Case HorzAlignment.Far : format.Alignment = StringAlignment.Far
+            End Select
+            Select Case TextOptions.VAlignment
+                Case VertAlignment.Center : format.LineAlignment = StringAlignment.Center
+                Case VertAlignment.Bottom : format.LineAlignment = StringAlignment.Far
+            End Select
+            Return format
+        End Function
+
         Private Sub OnChanged()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
