@@ -239,7 +239,7 @@ Partial Public Class DataFormat
             If result.GetType.ToString = "System.String" Then
                 R.Item(7) = result
             Else
-                R.Item(7) = Math.Round(result, 2)
+                R.Item(7) = Math.Round(CDbl(result), 2)
             End If
 
 
@@ -249,7 +249,7 @@ Partial Public Class DataFormat
             If result2.GetType.ToString = "System.String" Then
                 R.Item(8) = result2
             Else
-                R.Item(8) = Math.Round(result2, 2)
+                R.Item(8) = Math.Round(CDbl(result2), 2)
             End If
 
 
