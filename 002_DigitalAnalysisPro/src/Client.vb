@@ -7,8 +7,8 @@ Imports CLSys
 Public Class Client
     Public Declare Function MachineInfo Lib "MachineID.dll" Alias "GetMachineID" () As String
     Public Shared UserInfo As System.Security.Principal.GenericPrincipal
-    Public Shared ConnectionString As String = DecryptString128Bit("Mhw8WEcaNG0To7S3q5iSIjqURgxjWgxauCqKhgTKoQglAlDkPqmeJY0OIrGSWGY+JSWY1jmpGyFaZU/AwZBK5l+tg4XJQ1lrW8enXXVyVyBclFaNUr4j/HxW3cunaxsxyayGk8NMYbGLfSsW39FIigl/LkFHaG+qazobQHUTYdAvvMI1K+iGxHBu3hmcO4ddbBfnbvEVzuUn4wNCbcb7wA==", "DECRYPTION_KEY")
-    Public Shared CnnHistory As String = DecryptString128Bit("Mhw8WEcaNG0To7S3q5iSIjqURgxjWgxauCqKhgTKoQglAlDkPqmeJY0OIrGSWGY+JSWY1jmpGyFaZU/AwZBK5l+tg4XJQ1lrW8enXXVyVyBclFaNUr4j/HxW3cunaxsxyayGk8NMYbGLfSsW39FIigl/LkFHaG+qazobQHUTYdAvvMI1K+iGxHBu3hmcO4ddMsx7LLTV/RkMlQNp3dnYOU3Jc7k2GchVI0UWz5dBlH4=", "DECRYPTION_KEY")
+    Public Shared ConnectionString As String = If(System.Configuration.ConfigurationManager.ConnectionStrings("ConnectionString")?.ConnectionString, DecryptString128Bit("Mhw8WEcaNG0To7S3q5iSIjqURgxjWgxauCqKhgTKoQglAlDkPqmeJY0OIrGSWGY+JSWY1jmpGyFaZU/AwZBK5l+tg4XJQ1lrW8enXXVyVyBclFaNUr4j/HxW3cunaxsxyayGk8NMYbGLfSsW39FIigl/LkFHaG+qazobQHUTYdAvvMI1K+iGxHBu3hmcO4ddbBfnbvEVzuUn4wNCbcb7wA==", "DECRYPTION_KEY"))
+    Public Shared CnnHistory As String = If(System.Configuration.ConfigurationManager.ConnectionStrings("CnnHistory")?.ConnectionString, DecryptString128Bit("Mhw8WEcaNG0To7S3q5iSIjqURgxjWgxauCqKhgTKoQglAlDkPqmeJY0OIrGSWGY+JSWY1jmpGyFaZU/AwZBK5l+tg4XJQ1lrW8enXXVyVyBclFaNUr4j/HxW3cunaxsxyayGk8NMYbGLfSsW39FIigl/LkFHaG+qazobQHUTYdAvvMI1K+iGxHBu3hmcO4ddMsx7LLTV/RkMlQNp3dnYOU3Jc7k2GchVI0UWz5dBlH4=", "DECRYPTION_KEY"))
     Public Shared SessionUserID As Integer
     Public Shared Authenticated As Boolean
     Public Shared Function CheckUser(ByVal UserID As String, ByVal Password As String) As Short

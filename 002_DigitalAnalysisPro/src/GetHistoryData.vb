@@ -161,7 +161,7 @@ Public Class GetHistoryData
                     Application.DoEvents()
                     Pos += 1
                 End While
-                bw.Write(buffer, 0, size - 1)
+                bw.Write(buffer, 0, size)
                 bw.Flush()
                 bw.Close()
                 fs.Close()
@@ -174,6 +174,7 @@ Public Class GetHistoryData
             Me.lbl_ProValue.Visible = False
             objReader.Close()
             SqlConn.Close()
+            IsDownlaoded = True ' Mono raises Closed within Close, before the caller stores the result
             Me.Close()
             Return True
         Catch SQlEx As SqlException
