@@ -36,7 +36,9 @@ Partial Public Class StockFrm
             ' The first line is parsed as a Boolean. If the file is missing or the text cannot
             ' convert, the exception is swallowed and the checkbox keeps its designer value.
             oReader = New System.IO.StreamReader(Application.StartupPath + "\SttCl.dll")
-            CheckBox1.Checked = CType(oReader.ReadLine(), Boolean)
+            Dim Muted As Boolean = CType(oReader.ReadLine(), Boolean)
+            oReader.Close()
+            CheckBox1.Checked = Muted
         Catch ex As Exception
 
         End Try
@@ -61,7 +63,7 @@ Partial Public Class StockFrm
         GetMainTable()
         GetMsg()
         ' Image.FromFile throws if the file is missing, and that exception is not caught here.
-        Pic1.Image = System.Drawing.Image.FromFile((Application.StartupPath & "\2332.gif"))
+        Pic1.Image = System.Drawing.Image.FromFile((Application.StartupPath & "/2332.gif"))
         cmb_Type.SelectedIndex = 0
         cmb_Sh.SelectedIndex = 0
 
@@ -98,7 +100,7 @@ Partial Public Class StockFrm
         t1 = New System.Threading.Thread(AddressOf GetMsg)
         t1.Start()
     End Sub
-    Private Sub GetLiveData()
+    Friend Shared Sub GetLiveData()
         Dim BuffSize As Integer
         BuffSize = 20
         Dim outbyte(BuffSize - 1) As Byte
@@ -458,7 +460,7 @@ Partial Public Class StockFrm
 
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         DisposeActiveWindow()
         FrmID = 52
         CreateWindow()

@@ -16,6 +16,7 @@ Partial Public Class StockFrm
     Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
     Friend WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
     Friend WithEvents CalcEdit1 As DevExpress.XtraEditors.CalcEdit
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
     Private components As System.ComponentModel.IContainer
 #Region " Windows Form Designer generated code "
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -140,6 +141,7 @@ Partial Public Class StockFrm
         Me.LinkLabel8 = New System.Windows.Forms.LinkLabel
         Me.PictureBox16 = New System.Windows.Forms.PictureBox
         Me.LinkLabel3 = New System.Windows.Forms.LinkLabel
+        Me.LinkLabel5 = New System.Windows.Forms.LinkLabel
         Me.NicePanel1 = New PureComponents.NicePanel.NicePanel
         Me.PictureBox12 = New System.Windows.Forms.PictureBox
         Me.LinkLabel14 = New System.Windows.Forms.LinkLabel
@@ -1069,6 +1071,20 @@ Partial Public Class StockFrm
         Me.LinkLabel3.Text = "العمليات السريعه"
         Me.LinkLabel3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
+        'LinkLabel5
+        '
+        Me.LinkLabel5.ActiveLinkColor = System.Drawing.Color.Silver
+        Me.LinkLabel5.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.LinkLabel5.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.LinkLabel5.LinkColor = System.Drawing.Color.Navy
+        Me.LinkLabel5.Location = New System.Drawing.Point(28, 91)
+        Me.LinkLabel5.Name = "LinkLabel5"
+        Me.LinkLabel5.Size = New System.Drawing.Size(100, 14)
+        Me.LinkLabel5.TabIndex = 25
+        Me.LinkLabel5.TabStop = True
+        Me.LinkLabel5.Text = "استشارة في سهمك"
+        Me.LinkLabel5.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
         'NicePanel1
         '
         Me.NicePanel1.BackColor = System.Drawing.Color.Transparent
@@ -1382,6 +1398,7 @@ Partial Public Class StockFrm
         Me.NicePanel5.Controls.Add(Me.Lnk_EO)
         Me.NicePanel5.Controls.Add(Me.LinkLabel8)
         Me.NicePanel5.Controls.Add(Me.LinkLabel3)
+        Me.NicePanel5.Controls.Add(Me.LinkLabel5)
         Me.NicePanel5.Dock = System.Windows.Forms.DockStyle.Top
         Me.NicePanel5.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         HeaderImage17.ClipArt = PureComponents.NicePanel.ImageClipArt.None
@@ -1401,7 +1418,7 @@ Partial Public Class StockFrm
         Me.NicePanel5.OriginalFooterVisible = False
         Me.NicePanel5.OriginalHeight = 0
         Me.NicePanel5.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.NicePanel5.Size = New System.Drawing.Size(144, 92)
+        Me.NicePanel5.Size = New System.Drawing.Size(144, 116)
         ContainerStyle116.BackColor = System.Drawing.Color.FromArgb(CType(CType(213, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(241, Byte), Integer))
         ContainerStyle116.BaseColor = System.Drawing.Color.Transparent
         ContainerStyle116.BorderColor = System.Drawing.Color.FromArgb(CType(CType(1, Byte), Integer), CType(CType(45, Byte), Integer), CType(CType(150, Byte), Integer))

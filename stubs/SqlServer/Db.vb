@@ -12,7 +12,7 @@ Public Module Db
     Private Members As List(Of Member)
     Private Messages, FastOps As List(Of String())
     Private ReadOnly Cleared As New HashSet(Of String)
-    Private MarketState As Short, CurrentVersion As String
+    Private MarketState As Short, CurrentVersion As String, MarketDate As Date ' the market's date, that of its data
     Private History, Live As Byte()
     Private Const Part As Integer = 50000
 
@@ -25,6 +25,7 @@ Public Module Db
         Dim state = Rows(folder, "state.txt").ToDictionary(Function(f) f(0), Function(f) f(1))
         MarketState = CShort(state("MarketState"))
         CurrentVersion = state("Version")
+        MarketDate = ToDate(state("Date"))
         History = Zip(Path.Combine(folder, "history"))
         Live = Zip(Path.Combine(folder, "live"))
     End Sub
@@ -75,7 +76,7 @@ Public Module Db
                 Case "Mem_SetHddSerialToMember" : If m IsNot Nothing Then m.HddSer = CStr(a("@HddSer"))
                 Case "Mem_AddMemberActiveNow" : If m IsNot Nothing Then m.ActiveUntil = Now.AddMinutes(2)
                 Case "Mem_RemoveMemberActiveNow" : If m IsNot Nothing Then m.ActiveUntil = Nothing
-                Case "GetDateNow" : t = Scalar(Now)
+                Case "GetDateNow" : t = Scalar(MarketDate.Add(Now.TimeOfDay))
                 Case "Mem_GetEndDateByUserID" : If m IsNot Nothing AndAlso m.EndDate <> Nothing Then t = Scalar(m.EndDate)
                 Case "CheckHisFileDownloaded" : If m IsNot Nothing Then t = Scalar(m.HisDownloaded)
                 Case "SetHisFileDownloaded" : If m IsNot Nothing Then m.HisDownloaded = True

@@ -1,0 +1,3 @@
+Public Class DayReport
+    Inherits System.Windows.Forms.Form
+End Class

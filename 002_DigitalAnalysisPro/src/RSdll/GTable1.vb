@@ -1,0 +1,10 @@
+Namespace RSdll
+
+    ''' <summary>
+    ''' Fed by DataFormat.GTable.
+    ''' </summary>
+    Public Class GTable1
+
+    End Class
+
+End Namespace

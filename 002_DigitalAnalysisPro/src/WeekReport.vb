@@ -1,0 +1,3 @@
+Public Class WeekReport
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Fed by DataFormat.ExpectedOperationsForRisk.
+''' </summary>
+Public Class ExpRisk
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Fed by DataFormat.GetGMM.
+''' </summary>
+Public Class GM
+
+End Class

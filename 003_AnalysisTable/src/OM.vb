@@ -1,0 +1,6 @@
+''' <summary>
+''' Fed by DataFormat.GetOM.
+''' </summary>
+Public Class OM
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Fed by DataFormat.VolAnalysis.
+''' </summary>
+Public Class VolAnalysis
+
+End Class

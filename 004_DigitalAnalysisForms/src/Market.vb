@@ -1,0 +1,6 @@
+''' <summary>
+''' Fed by DataFormat.MarketMonitoring.
+''' </summary>
+Public Class Market
+
+End Class
