@@ -14,6 +14,11 @@ Imports Xunit
 Public Class DataFormatTests
 
     Public Sub New()
+        UseTestData()
+    End Sub
+
+    ''' <summary>Places the test data and sets the date and market state as StockFrm does.</summary>
+    Friend Shared Sub UseTestData()
         Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
         TestUi.Place("Stocks.txt", "1.txt", "BasicData.Xml")
         CLSys.DateCondition.DateNow = New Date(2008, 3, 17)

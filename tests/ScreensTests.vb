@@ -1,4 +1,3 @@
-Imports System.Globalization
 Imports System.Reflection
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
@@ -14,11 +13,7 @@ Imports Xunit
 Public Class ScreensTests
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
-        TestUi.Place("Stocks.txt", "1.txt", "BasicData.Xml")
-        CLSys.DateCondition.DateNow = New Date(2008, 3, 17)
-        PriceData.EndDay = False
-        PriceData.MakeRSTable(False)
+        DataFormatTests.UseTestData()
     End Sub
 
     ''' <summary>Puts screen in a shown window as StockFrm puts it in its panel.</summary>

@@ -55,7 +55,7 @@ End Module
 Public Class ServerTests
 
     <Fact>
-    Public Sub Login_of_a_paid_member_authenticates_it_until_its_end_date()
+    Public Sub LoginOfAPaidMemberAuthenticatesItUntilItsEndDate()
         Dim name = NewName()
         Dim id = AddMember(name, 30)
         Client.Authenticated = False
@@ -66,7 +66,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub Unpaid_wrong_password_and_expired_members_are_refused()
+    Public Sub UnpaidWrongPasswordAndExpiredMembersAreRefused()
         StandIn.Use()
         Client.Authenticated = False
         Dim codes As New List(Of Short)
@@ -81,7 +81,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub A_second_login_is_refused_until_the_session_ends()
+    Public Sub ASecondLoginIsRefusedUntilTheSessionEnds()
         Dim name = NewName()
         AddMember(name, 7)
         TestUi.Answering(Sub() Client.CheckUser(name, name))
@@ -95,7 +95,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub A_message_is_read_once_then_cleared()
+    Public Sub AMessageIsReadOnceThenCleared()
         Dim id = AddMember(NewName(), 7)
         Dim r = Client.GetMsgByUserID(id)
         Assert.True(r.Read())
@@ -109,7 +109,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub The_message_history_holds_the_members_own_and_common_messages()
+    Public Sub TheMessageHistoryHoldsTheMembersOwnAndCommonMessages()
         StandIn.Use()
         Client.SessionUserID = 2
         Dim dt = Client.GetMsgHistory()
@@ -118,7 +118,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub Fast_operations_take_their_price_from_the_servers_list()
+    Public Sub FastOperationsTakeTheirPriceFromTheServersList()
         StandIn.Use()
         TestUi.Place("Stocks.txt", "1.txt", "BasicData.Xml")
         CLSys.DateCondition.DateNow = #3/17/2008#
@@ -129,7 +129,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub The_history_download_writes_the_served_zip_also_when_resumed()
+    Public Sub TheHistoryDownloadWritesTheServedZipAlsoWhenResumed()
         StandIn.Use()
         Dim zip = Path.Combine(TestUi.AppDir, "Data.zip")
         File.Delete(zip)

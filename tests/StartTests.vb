@@ -39,7 +39,7 @@ Public Class StartTests
     End Function
 
     <Fact>
-    Public Sub Registration_stores_an_unpaid_member_and_refuses_a_taken_or_empty_user_name()
+    Public Sub RegistrationStoresAnUnpaidMemberAndRefusesATakenOrEmptyUserName()
         StandIn.Use()
         Dim name = NewName()
         Dim details = {"txt_UserID", name, "txt_Password", "pw", "txt_RePassword", "pw", "txt_Mobile", "0500000001", "txt_Email", name & "@mail.example"}
@@ -65,7 +65,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Login_refuses_an_unknown_user_and_lets_a_paid_member_in()
+    Public Sub LoginRefusesAnUnknownUserAndLetsAPaidMemberIn()
         Dim name = NewName()
         Dim id = AddMember(name, 30)
         Client.Authenticated = False
@@ -111,7 +111,7 @@ Public Class StartTests
     End Function
 
     <Fact>
-    Public Sub The_main_window_shows_the_version_the_end_date_and_the_main_table()
+    Public Sub TheMainWindowShowsTheVersionTheEndDateAndTheMainTable()
         Dim f = OpenMain()
         Try
             Assert.Equal("الإصدار " & CLSys.VSys.Version, Find(Of PureComponents.NicePanel.NicePanel)(f, "NicePanel2").HeaderText)
@@ -124,7 +124,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Each_link_opens_its_screen_with_rows()
+    Public Sub EachLinkOpensItsScreenWithRows()
         Dim f = OpenMain()
         Dim days = Function(d As Form)
                        If Not TypeOf d Is InputNumber Then Return False
@@ -162,7 +162,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub The_type_filter_narrows_the_main_table()
+    Public Sub TheTypeFilterNarrowsTheMainTable()
         Dim f = OpenMain()
         Try
             Dim all = Rows(Shown(f))
@@ -175,7 +175,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Muting_the_messages_is_kept_in_SttCl_dll_for_the_next_start()
+    Public Sub MutingTheMessagesIsKeptInSttClDllForTheNextStart()
         File.WriteAllText(Path.Combine(TestUi.AppDir, "SttCl.dll"), "False")
         Dim f = OpenMain()
         Find(Of CheckBox)(f, "CheckBox1").Checked = True
@@ -188,6 +188,49 @@ Public Class StartTests
         Finally
             Find(Of CheckBox)(f, "CheckBox1").Checked = False
             Shut(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GetLiveDataWritesTheServedLiveZip()
+        StandIn.Use()
+        Dim zip = Path.Combine(TestUi.AppDir, "1.zip"), folder = Path.Combine(Path.GetTempPath(), NewName())
+        File.Delete(zip)
+        GetLiveDataAndActiveCnn.GetLiveData()
+        Dim z As New Chilkat.Zip
+        Assert.True(z.OpenZip(zip))
+        Assert.Equal(1, z.Unzip(folder))
+        Assert.Equal(File.ReadAllBytes(Path.Combine(DataFolder, "live", "1.txt")), File.ReadAllBytes(Path.Combine(folder, "1.txt")))
+        File.Delete(zip)
+    End Sub
+
+    ''' <summary>Each market state served by a stand-in started on a copy of the data with that state.</summary>
+    <Fact>
+    Public Sub GetMsgShowsTheMarketStateAndTheEndOfDay()
+        Dim folder = Path.Combine(Path.GetTempPath(), NewName())
+        For Each source In Directory.GetFiles(DataFolder, "*", SearchOption.AllDirectories)
+            Dim target = folder & source.Substring(DataFolder.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(source, target)
+        Next
+        Dim state = Path.Combine(folder, "state.txt"), shipped = File.ReadAllText(state)
+        Dim f As New StockFrm, header = Find(Of PureComponents.NicePanel.NicePanel)(f, "MarketState")
+        Try
+            For Each s In {New Object() {1, "السوق مفتوح", Color.GreenYellow, False}, New Object() {0, "السوق مغلق", Color.Red, False},
+                             New Object() {2, "السوق مغلق", Color.Red, True}}
+                File.WriteAllText(state, Text.RegularExpressions.Regex.Replace(shipped, "MarketState\t\d+", "MarketState" & vbTab & s(0)))
+                Client.ConnectionString = "Data Source=127.0.0.1," & SqlServer.Tds.Start(0, folder) & ";User ID=test;Password=test;Encrypt=False"
+                Client.SessionUserID = 1
+                header.HeaderText = ""
+                header.Style.HeaderStyle.ForeColor = Color.Empty
+                AnalysisTableManagement.PriceData.EndDay = Not s(3)
+                TestUi.Answering(Sub() GetType(StockFrm).GetMethod("GetMsg", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing))
+                Assert.Equal({s(1), s(2), s(3)}, {header.HeaderText, header.Style.HeaderStyle.ForeColor, AnalysisTableManagement.PriceData.EndDay})
+            Next
+        Finally
+            f.Dispose()
+            SqlServer.Db.Load(DataFolder)
+            StandIn.Use()
         End Try
     End Sub
 End Class
