@@ -1017,7 +1017,7 @@ Partial Public Class StockFrm
         Me.Lnk_Exit.LinkColor = System.Drawing.Color.Red
         Me.Lnk_Exit.Location = New System.Drawing.Point(32, 40)
         Me.Lnk_Exit.Name = "Lnk_Exit"
-        Me.Lnk_Exit.Size = New System.Drawing.Size(80, 16)
+        Me.Lnk_Exit.Size = New System.Drawing.Size(40, 20)
         Me.Lnk_Exit.TabIndex = 20
         Me.Lnk_Exit.TabStop = True
         Me.Lnk_Exit.Text = "خروج ."
