@@ -7,8 +7,8 @@ Imports Xunit
 
 ''' <summary>
 ''' Each analysis screen, opened as StockFrm opens it, shows the table of the DataFormat function
-''' that feeds it (computed from tests/data as in DataFormatTests), a column for each field; the
-''' inbox shows the messages of the chosen category.
+''' that feeds it (computed from the same price files as in DataFormatTests), a column for each
+''' field; the inbox shows the messages of the chosen category.
 ''' </summary>
 Public Class ScreensTests
 

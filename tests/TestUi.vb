@@ -16,8 +16,8 @@ Public Module TestUi
         End Get
     End Property
 
-    ''' <summary>Copies files from tests/data, or else from the program's output (the files that
-    ''' ship with it), into the program's folder.</summary>
+    ''' <summary>Copies files from data/ (the server stand-in's price files), or else from the
+    ''' program's output (the files that ship with it), into the program's folder.</summary>
     Public Sub Place(ParamArray names() As String)
         Dim output = Path.GetDirectoryName(GetType(TestUi).Assembly.Location)
         For Each name In names
