@@ -22,6 +22,10 @@ Public Class AboutTests
         Assert.Empty(others)
         Assert.Contains("-- TRIAL VERSION --", texts)
         Assert.Equal("version " & GetType(FactAttribute).Assembly.GetName().Version.ToString(), version)
+        ' Above 96 DPI a font keeps its pixel size on the unscaled logo: 7 pt at 144 DPI gives 7 * 96 / 144.
+        Dim checkFontDpi = GetType(AboutForm).GetMethod("CheckFontDpi", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim appearance As New DevExpress.Utils.AppearanceDefault(Color.Empty, Color.Empty, New Font(FontFamily.GenericSansSerif, 7))
+        Assert.Equal(4.67, CType(checkFontDpi.Invoke(Nothing, {appearance, CSng(96 / 144)}), Font).Size, 2)
     End Sub
 
     <Fact>

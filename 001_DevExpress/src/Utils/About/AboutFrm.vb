@@ -26,8 +26,8 @@ Namespace Utils.About
             Dim gi As DevExpress.Utils.Drawing.GraphicsInfo = New DevExpress.Utils.Drawing.GraphicsInfo()
             Try
                 g = gi.AddGraphics(g)
-                ' At 144 DPI, fc = 96 / 144 ≈ 0.667, so a 7 pt font becomes 7 / 0.667 = 10.5 pt.
-                ' At 96 DPI the sizes are unchanged.
+                ' At 144 DPI, fc = 96 / 144 ≈ 0.667, so a 7 pt font becomes 7 * 0.667 ≈ 4.7 pt and
+                ' keeps its pixel size on the unscaled logo. At 96 DPI the sizes are unchanged.
                 Dim fc As Single = 96 / g.DpiX
                 copyRightAppearance.Font = CheckFontDpi(copyRightAppearance, fc)
                 versionAppearance.Font = CheckFontDpi(versionAppearance, fc)
@@ -38,11 +38,11 @@ Namespace Utils.About
         End Sub
 
         ''' <summary>
-        ''' Dividing by a factor below 1 enlarges the font. Only family and size are kept; the style
-        ''' becomes Regular.
+        ''' Multiplying by a factor below 1 shrinks the font back to its 96 DPI pixel size. Only
+        ''' family and size are kept; the style becomes Regular.
         ''' </summary>
         Private Shared Function CheckFontDpi(ByVal appearance As AppearanceDefault, ByVal sc As Single) As Font
-            Return New Font(appearance.Font.FontFamily, appearance.Font.Size / sc)
+            Return New Font(appearance.Font.FontFamily, appearance.Font.Size * sc)
         End Function
 
         Private Shared _checkDpi As Boolean = False
@@ -243,6 +243,7 @@ Namespace Utils.About
             p.StartInfo.Verb = "Open"
             p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
             p.Start()
+            p.Dispose()
         End Sub
         ''' <summary>
         ''' Overridden to prevent the form from being scaled
