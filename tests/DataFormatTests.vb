@@ -134,22 +134,27 @@ Public Class DataFormatTests
     Public Sub ExpectedOperationsBuyOnlyWhereTheSetupHolds()
         ' 1001: prior close 25.5 is above P 25.03 and MainDayTrend is up; L3 = 24.84, L4 = 24.18,
         ' H3 = 26.16, R1 = 26.47: P = max((25.03 + 24.84) / 2, 23.84), L3 = 23.84, X = H3, Y = R1,
-        ' Stop = L4 - 1, to 1 place. Grade: 5-session mean 25 > 0 and > 10-session 23, buy / sell 2;
-        ' 80000 / 2000000 is under 5 %: 3 points. Its sector TBSI is up.
+        ' Stop = L4 - 1, to 1 place. Grade: 5-session mean 25 > 10-session 23, buy / sell 2;
+        ' 80000 / 2000000 is under 5 %: 2 points. Its sector TBSI is up.
         Dim t = DataFormat.ExpectedOperations()
         Assert.Equal(3, t.Rows.Count)
-        Assert.Equal("شراء 24.9 23.8 26.2 26.5 23.2 جيد جدا جيد للعمل",
+        Assert.Equal("شراء 24.9 23.8 26.2 26.5 23.2 جيد جيد للعمل",
                      Cells(Row(t, "1001"), "OP", "P", "L3", "X", "Y", "Stop", "B", "Tr"))
         Assert.Equal("----- -----", Cells(Row(t, "2001"), "OP", "Tr"))
         Assert.True(DataFormat.TASITr)
         ' TASI 10200 is above (10250 + 10100 + 10200) / 3.
         Assert.Equal("صعود", DataFormat.GetTASITrind())
+        ' A flat last bar (all at 25.5) takes the range and the open (24.8) of the session before it.
+        Dim last = PriceData.MainTable.Table.Select("ticker='1001' AND Date='20080316'")(0)
+        last("open") = 25.5 : last("high") = 25.5 : last("low") = 25.5
+        Assert.Empty(TestUi.Answering(Sub() t = DataFormat.ExpectedOperations()))
+        Assert.Equal("شراء", Row(t, "1001")("OP"))
     End Sub
 
     <Fact>
     Public Sub ExpectedOperationsForRiskBuyWhenOpenAndCloseAreAboveP()
         Dim t = DataFormat.ExpectedOperationsForRisk()
-        Assert.Equal("شراء 24.9 23.8 26.2 26.5 23.2 جيد جدا", Cells(Row(t, "1001"), "OP", "P", "L3", "X", "Y", "Stop", "B"))
+        Assert.Equal("شراء 24.9 23.8 26.2 26.5 23.2 جيد", Cells(Row(t, "1001"), "OP", "P", "L3", "X", "Y", "Stop", "B"))
         Assert.Equal("----- ", Cells(Row(t, "3001"), "OP", "P"))     ' 50 is not above P 50
     End Sub
 
@@ -218,10 +223,29 @@ Public Class DataFormatTests
     Public Sub DigitalScreenFigures()
         ' Bought 100 at 24, now 26: gain 200; next level above 26 is R1 26.47; 26 is above P 25.03.
         Assert.Equal("26 200 26.47 24.18 الوضع آمن", Cells(DataFormat.GetMgain("1001", 24, 100, 26).Rows(0), "Pr", "Los", "Next_r", "L4", "Saf"))
+        ' 25.4 lies between P 25.03 and R1 26.47.
+        Assert.Equal("26.47", DataFormat.GetMgain("1001", 24, 100, 25.4).Rows(0)("Next_r"))
         Assert.Equal(24.84, DataFormat.GetSinglCompany("1001"), 2)
-        ' 2001 from Saturday 8 March: high 40.6, low 37.6, fifth close 37.7; pivot 115.9 / 3.
+        ' 2001 from Saturday 8 March: high 40.6, low 37.6, fifth close 37.7; pivot 115.9 / 3, R1 = 2P - 37.6.
         Dim week = DataFormat.GetLastWeekFormulas("2001").Cast(Of Double).Select(Function(v) Math.Round(v, 3))
-        Assert.Equal({3.0, 36.875, 38.633, 36.667, 35.633, 32.633, 29.633}, week)
+        Assert.Equal({3.0, 36.875, 38.633, 39.667, 35.633, 32.633, 29.633}, week)
+    End Sub
+
+    <Fact>
+    Public Sub AStockWithOneFlatSessionOrNoLiveRowKeepsTheTablesWhole()
+        ' 2001 has a single session, at 37.7 all day; 3001 (suspended) has no live row.
+        Dim stocks = IO.Path.Combine(TestUi.AppDir, "Stocks.txt"), live = IO.Path.Combine(TestUi.AppDir, "1.txt")
+        IO.File.WriteAllLines(stocks, IO.File.ReadAllLines(stocks).Where(Function(l) Not l.StartsWith("2001")).Concat({"2001,D,20080316,37.7,37.7,37.7,37.7,28000"}))
+        IO.File.WriteAllLines(live, IO.File.ReadAllLines(live).Where(Function(l) Not l.StartsWith("3001")))
+        PriceData.MakeRSTable(False)
+        Assert.Equal("37.7 37.7 37.7", Cells(Row(PriceData.RSTable.Table, "2001"), "S1", "P", "R1"))
+        For Each t As DataTable In {DataFormat.GTable(), DataFormat.GetCamarilla(), DataFormat.GetGMM(), DataFormat.GetOM(), DataFormat.GetAvrM(),
+                       DataFormat.ExpectedOperations(), DataFormat.ExpectedOperationsForRisk(), DataFormat.VolAnalysis(), DataFormat.Feb(5),
+                       DataFormat.DAO(5), DataFormat.GetMState(), DataFormat.MarketMonitoring()}
+            Assert.Equal("1001 2001", String.Join(" ", t.Select("CodeID <> 'TASI'").Select(Function(r) r("CodeID"))))
+        Next
+        ' Its week has one session, so its close is that session's.
+        Assert.Equal(37.7, CDbl(DataFormat.GetLastWeekFormulas("2001")(1)))
     End Sub
 
 End Class

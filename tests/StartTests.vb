@@ -137,9 +137,12 @@ Public Class StartTests
                               "Lnk_MS:MState", "LinkLabel8:ExpRisk", "LinkLabel3:ExpMogh", "LinkLabel13:JPCandles", "LinkLabel14:Market",
                               "LinkLabel4:VolAnalysis", "FebLink:Feb", "DAOLink:DAO", "Lnk_RS:RS", "Lnk_AvrM:AvrM", "Lnk_RS_F:RS_F_D_E",
                               "LinkLabel12:Form1"}.Select(Function(s) s.Split(":"c))
+                Dim before = Shown(f)
                 Assert.Empty(Press(f, link(0), days))
                 Assert.Equal(link(1), Shown(f).GetType().Name)
                 Assert.True(Rows(Shown(f)) > 0, link(0))
+                ' The view that left the panel is disposed, but for AvrM, which is kept for reuse.
+                Assert.True(before.IsDisposed Xor TypeOf before Is AnalysisTable.AvrM, link(0))
             Next
             Press(f, "LinkLabel11")
             Assert.NotEmpty(Find(Of ListBox)(Shown(f), "LUsersList").Items)
@@ -150,12 +153,13 @@ Public Class StartTests
             Press(d, "OK")
             Press(d, "Yes")
             Assert.True(Rows(Find(Of Panel)(d, "P_Ctrl")) > 0)
+            Dim first = Find(Of Panel)(d, "P_Ctrl").Controls(0)
             Fill(d, "Y", "100000")
             Press(d, "OK")
             Assert.True(Find(Of GroupBox)(d, "St2").Visible And Val(Find(Of Label)(d, "lbl_los").Text) > 0)
             Find(Of RadioButton)(d, "r_1").Checked = True
             Press(d, "OK1")
-            Assert.True(Rows(Find(Of Panel)(d, "P_Ctrl")) > 0)
+            Assert.True(Rows(Find(Of Panel)(d, "P_Ctrl")) > 0 And first.IsDisposed)
         Finally
             Shut(f)
         End Try

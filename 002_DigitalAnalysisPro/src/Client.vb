@@ -53,6 +53,7 @@ Public Class Client
                 End Select
             End If
         Catch ex As SqlException
+            Cnn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "خطأ بالإتصال بقاعدة البيانات")
         End Try
     End Function
@@ -111,6 +112,7 @@ Public Class Client
             Cnn.Close()
             Return p.Value
         Catch ex As SqlException
+            Cnn.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "خطأ بالإتصال بقاعدة البيانات")
         End Try
     End Function
@@ -293,7 +295,7 @@ Public Class Client
                 Return False
             End If
         End If
-        Return True
+        Return False
     End Function
     Public Shared Function DecryptString128Bit(ByVal vstrStringToBeDecrypted As String, ByVal vstrDecryptionKey As String) As String
 

@@ -111,6 +111,9 @@ Public Class Digital
             obj.lbl_WS2.Text = obj.lbl_WS2.Text.Replace("WS2", " " & Math.Round(Alist.Item(4), 2) & " ")
             P_Ctrl.Dock = DockStyle.Fill
             obj.Dock = DockStyle.Fill
+            For Each c As Control In P_Ctrl.Controls.Cast(Of Control).ToArray()
+                c.Dispose()
+            Next
             P_Ctrl.Controls.Clear()
             P_Ctrl.Controls.Add(obj)
             obj.Show()
@@ -152,6 +155,9 @@ Public Class Digital
         Timer1.Enabled = True
         mo = New DigitalAnalysisForms.Morag
         mo.TopLevel = False
+        For Each c As Control In P_Ctrl.Controls.Cast(Of Control).ToArray()
+            c.Dispose()
+        Next
         P_Ctrl.Controls.Clear()
         P_Ctrl.Controls.Add(mo)
         mo.RS_Grid.DataSource = DataFormat.GetMgain(X.SelectedValue, Val(Y.Text), Val(Z.Text), DvLivePrice(0).Row("pr"))

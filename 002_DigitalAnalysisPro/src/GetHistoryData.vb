@@ -152,7 +152,7 @@ Public Class GetHistoryData
                     size = objReader.GetBytes(1, FromSize, buffer, 0, RSize)
                     Me.ProgressBar1.Value = Pos
                     If Pos * 50 < 1024 Then
-                        Me.lbl_ProValue.Text = Pos & " Bytes"
+                        Me.lbl_ProValue.Text = Pos * 50 & " Bytes"
                     ElseIf (Pos * 50) < 1048576 Then
                         Me.lbl_ProValue.Text = Math.Round((Pos * 50) / 1024, 2) & " KB"
                     ElseIf Pos * 50 > 1048576 Then
@@ -195,6 +195,10 @@ Public Class GetHistoryData
             Me.Timer1.Enabled = True
             Return False
         Catch ex As Exception
+            If bw IsNot Nothing Then bw.Close()
+            If fs IsNot Nothing Then fs.Close()
+            If objReader IsNot Nothing Then objReader.Close()
+            SqlConn.Close()
             Frm.Close()
             MessageBox.Show("عفواً لم يتمكن النظام من الإتصال بقاعدة البيانات", "Connection Failed!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Function

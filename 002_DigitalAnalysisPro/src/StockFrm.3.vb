@@ -40,6 +40,7 @@ Partial Public Class StockFrm
             oReader.Close()
             CheckBox1.Checked = Muted
         Catch ex As Exception
+            If oReader IsNot Nothing Then oReader.Close()
 
         End Try
         Dim fi1 As FileInfo = New FileInfo(Application.StartupPath & "\Update.zip")
@@ -112,6 +113,7 @@ Partial Public Class StockFrm
         Dim RemoteData As New SqlConnection(Client.ConnectionString)
         Dim myCmd As New SqlCommand("GetLiveFileUpdate", RemoteData)
         Dim startIndex As Long = 0
+        Dim WriteData As FileStream = Nothing
 
         myCmd.CommandType = CommandType.StoredProcedure
         Try
@@ -123,7 +125,7 @@ Partial Public Class StockFrm
 
                 ' FileMode.Create truncates 1.zip for every row returned, so only the last row's
                 ' bytes survive to be unzipped.
-                Dim WriteData As New FileStream(folderPath & "\1.zip", FileMode.Create, FileAccess.Write)
+                WriteData = New FileStream(folderPath & "\1.zip", FileMode.Create, FileAccess.Write)
                 Dim outfile As BinaryWriter = New BinaryWriter(WriteData)
 
                 startIndex = 0
@@ -132,7 +134,7 @@ Partial Public Class StockFrm
                 retval = reader.GetBytes(0, startIndex, outbyte, 0, BuffSize)
 
                 ' Continue reading and writing while there are bytes beyond the size of the buffer.
-                Dim i As Int16 = 0
+                Dim i As Integer = 0
                 ' A full 20-byte read means more data may follow; a short read ends the loop. A
                 ' 45-byte blob gives reads of 20, 20 and 5, so two full writes and a final write
                 ' of 5. A 40-byte blob ends with a read of 0, and the final write is empty.
@@ -169,6 +171,10 @@ Partial Public Class StockFrm
         Catch sqlEx As SqlException
         Catch ex As Exception
 
+        Finally
+            ' Closes what an error left open: the file, and the connection with its reader.
+            If WriteData IsNot Nothing Then WriteData.Close()
+            If RemoteData IsNot Nothing Then RemoteData.Close()
         End Try
 
     End Sub
@@ -455,7 +461,7 @@ Partial Public Class StockFrm
             PAnl.Controls.Add(x)
             x.Show()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -585,8 +591,8 @@ Partial Public Class StockFrm
         End Select
     End Sub
     ''' <summary>
-    ''' Every ID built in CreateWindow needs a case here. For IDs without one, such as 9, 50 to 53
-    ''' and 59, only the panel is cleared and the form itself is not disposed.
+    ''' Every ID built in CreateWindow needs a case here. Views shown without one, such as 50 to 53,
+    ''' 59 and the RS views, are disposed as they leave the panel; AvrM (9) is kept for reuse.
     ''' </summary>
     Private Sub DisposeActiveWindow()
         Select Case FrmID
@@ -621,6 +627,9 @@ Partial Public Class StockFrm
                 G_DAO.Dispose()
 
         End Select
+        For Each c As Control In PAnl.Controls.Cast(Of Control).ToArray()
+            If c IsNot AvrM Then c.Dispose()
+        Next
         PAnl.Controls.Clear()
 
     End Sub

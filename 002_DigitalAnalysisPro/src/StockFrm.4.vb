@@ -228,6 +228,7 @@ Partial Public Class StockFrm
         If Not Client.SessionUserID.ToString = "0" Then
 
             Dim myReader As SqlDataReader = Client.GetMsgByUserID(Client.SessionUserID)
+            Try
             If myReader.HasRows Then
                 ' Only the last row read is kept. Earlier rows are overwritten.
                 While myReader.Read
@@ -237,6 +238,9 @@ Partial Public Class StockFrm
                 End While
 
             End If
+            Finally
+                myReader.Close()
+            End Try
 
             ' This exact text clears the message and ends the session and the process.
             If Msgtxt = "#@#" Then
@@ -244,7 +248,6 @@ Partial Public Class StockFrm
                 Client.EndSession()
                 End
             End If
-            myReader.Close()
 
             ' State 2 is shown as closed like state 0, but also sets PriceData.EndDay. Any other
             ' value leaves header and EndDay unchanged.

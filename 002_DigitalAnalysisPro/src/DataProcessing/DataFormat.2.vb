@@ -35,9 +35,8 @@ Partial Public Class DataFormat
             Cl = PriceData.MainTable(0).Row("Close")
             Dim Yopen As Double = PriceData.MainTable(0).Row("Open")
             ' A high equal to the low means the latest bar has no range, so the previous bar's
-            ' high, low and open are used instead. This needs at least two history rows for the
-            ' ticker, or index 1 throws.
-            If Yhigh = YLow Then
+            ' high, low and open are used instead, when the ticker has a previous bar.
+            If Yhigh = YLow AndAlso PriceData.MainTable.Count > 1 Then
                 Yhigh = Math.Max(PriceData.MainTable(1).Row("high"), PriceData.MainTable(0).Row("high"))
                 YLow = Math.Min(PriceData.MainTable(1).Row("low"), PriceData.MainTable(0).Row("low"))
                 Yopen = PriceData.MainTable(1).Row("Open")
@@ -59,15 +58,16 @@ Partial Public Class DataFormat
             drrow(5) = Math.Round(Formulas.GetH3(Cl, Range), 2)
             drrow(6) = Math.Round(Formulas.GetH4(Cl, Range), 2)
             ' DV(0) is the first live quote for this code. A stock missing from the live file
-            ' throws here.
+            ' is left out.
             DV.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
-            Dim Next_S As String = Formulas.GetNext_S(DV(0).Row("pr"), PriceData.RSTable(i).Row("S1"), PriceData.RSTable(i).Row("S2"), PriceData.RSTable(i).Row("S3"), PriceData.RSTable(i).Row("S4"), PriceData.RSTable(i).Row("R1"), PriceData.RSTable(i).Row("R2"), PriceData.RSTable(i).Row("R3"), PriceData.RSTable(i).Row("R4"), PriceData.RSTable(i).Row("P"))
+            If DV.Count = 0 Then Continue For
+            Dim Next_S As Object = Formulas.GetNext_S(DV(0).Row("pr"), PriceData.RSTable(i).Row("S1"), PriceData.RSTable(i).Row("S2"), PriceData.RSTable(i).Row("S3"), PriceData.RSTable(i).Row("S4"), PriceData.RSTable(i).Row("R1"), PriceData.RSTable(i).Row("R2"), PriceData.RSTable(i).Row("R3"), PriceData.RSTable(i).Row("R4"), PriceData.RSTable(i).Row("P"))
             If Next_S.GetType.ToString = "System.String" Then
                 drrow(7) = Next_S
             Else
                 drrow(7) = Math.Round(CDbl(Next_S), 2)
             End If
-            Dim Next_R As String = Formulas.GetNext_R(DV(0).Row("pr"), PriceData.RSTable(i).Row("S1"), PriceData.RSTable(i).Row("S2"), PriceData.RSTable(i).Row("S3"), PriceData.RSTable(i).Row("S4"), PriceData.RSTable(i).Row("R1"), PriceData.RSTable(i).Row("R2"), PriceData.RSTable(i).Row("R3"), PriceData.RSTable(i).Row("R4"), PriceData.RSTable(i).Row("P"))
+            Dim Next_R As Object = Formulas.GetNext_R(DV(0).Row("pr"), PriceData.RSTable(i).Row("S1"), PriceData.RSTable(i).Row("S2"), PriceData.RSTable(i).Row("S3"), PriceData.RSTable(i).Row("S4"), PriceData.RSTable(i).Row("R1"), PriceData.RSTable(i).Row("R2"), PriceData.RSTable(i).Row("R3"), PriceData.RSTable(i).Row("R4"), PriceData.RSTable(i).Row("P"))
             If Next_R.GetType.ToString = "System.String" Then
                 drrow(8) = Next_R
             Else
@@ -101,6 +101,7 @@ Partial Public Class DataFormat
 
         For i As Short = 0 To PriceData.RSTable.Count - 1
             DV.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+            If DV.Count = 0 Then Continue For
             PriceData.MainTable.RowFilter = "ticker='" & PriceData.RSTable(i).Row("CodeID") & "'"
             PriceData.MainTable.Sort = "Date Desc"
             Dim dr As DataRow

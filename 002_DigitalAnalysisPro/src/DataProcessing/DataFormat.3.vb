@@ -34,6 +34,7 @@ Partial Public Class DataFormat
         SF.Label1.Visible = True
         SF.P1.Visible = True
         SF.Show()
+        Try
         ReAvrM = New DataTable
         View1 = New DataView
 
@@ -73,6 +74,8 @@ Partial Public Class DataFormat
             MainTable.RowFilter = "ticker='" & RSTable.Item(arR).Row("CodeID") & "'"
             MainTable.Sort = "Date Desc"
             View1.RowFilter = "Code='" & RSTable.Item(arR).Row("CodeID") & "'"
+            ' A stock with no live row is left out.
+            If View1.Count = 0 Then Continue For
 
             ' Save live price & last close
             Row.Item(9) = View1.Item(0).Row.Item("pr")
@@ -185,8 +188,10 @@ Partial Public Class DataFormat
         Next
 
         '_______________________________________________
-        ' close the Status Form
-        SF.Dispose()
+        ' close the Status Form, also when a row fails
+        Finally
+            SF.Dispose()
+        End Try
 
         ISAvrM = True
         ' GetLivePrToAvrM reuses this table, so GetAvrM must run first.
@@ -210,6 +215,7 @@ Partial Public Class DataFormat
         ' An Int16 counter limits the table to 32767 rows.
         For ari As Int16 = 0 To GetLivePrToAvrM.Rows.Count - 1
             View1.RowFilter = "Code='" & GetLivePrToAvrM.Rows(ari).Item(0) & "'"
+            If View1.Count = 0 Then Continue For
 
             GetLivePrToAvrM.Rows(ari).Item(9) = View1.Item(0).Row.Item("pr")
 

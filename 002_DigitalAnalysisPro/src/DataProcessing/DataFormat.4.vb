@@ -67,8 +67,8 @@ Partial Public Class DataFormat
             Open = PriceData.MainTable(0).Row("Open")
             Dim dblPR_C As Double
             ' On a flat bar (high = low), the previous day is merged in to get a usable range, and
-            ' 20 is added to SS later. This needs at least two history rows.
-            If high = low Then '当前高价与低价相等
+            ' 20 is added to SS later, when the ticker has a previous day.
+            If high = low AndAlso PriceData.MainTable.Count > 1 Then '当前高价与低价相等
                 high = Math.Max(PriceData.MainTable(1).Row("high"), PriceData.MainTable(0).Row("high"))
                 low = Math.Min(PriceData.MainTable(1).Row("low"), PriceData.MainTable(0).Row("low"))
                 Open = PriceData.MainTable(1).Row("Open")
@@ -95,11 +95,11 @@ Partial Public Class DataFormat
             ' L3+2 = close - 0.55 × range + 2. For example, close 50, high 52 and low 48 give
             ' 49.8.
             row(7) = Math.Round((PriceData.MainTable(0).Row("close")) - ((high - low) * 1.1 / 2) + 2, 2)
-            ' The live file is reread for every stock. Each code must have a matching row, or
-            ' codeData(0) fails.
+            ' The live file is reread for every stock. A code with no matching row is left out.
             codeData.Table = DataSource.GetLiveDataFromTextFile(vbTab, Application.StartupPath & "\1.txt")
 
             codeData.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+            If codeData.Count = 0 Then Continue For
 
             Dim Upper6 As Double
             ' After the close, pr is used as is. Otherwise ch is taken off pr.

@@ -41,9 +41,9 @@ Partial Public Class DataFormat
             If RSTable(I).Row("CodeID") <> "TASI" Then
                 'Set Filter For Expected Data
                 BasicData.RowFilter = "CodeID='" & RSTable(I).Row("CodeID") & "'"
-                ' Every stock code other than TASI needs at least one matching live row, because
-                ' Item(0) is read without a count check.
+                ' A stock with no live row (a suspended one) is left out of the table.
                 LiveDataView.RowFilter = "Code='" & RSTable(I).Row("CodeID") & "'"
+                If LiveDataView.Count = 0 Then Continue For
 
                 ' At end of day the live price is used as it stands. Otherwise the day's change is
                 ' taken off, so pr 25.4 with ch 0.6 gives LC 24.8.
@@ -66,9 +66,9 @@ Partial Public Class DataFormat
                 MDAy_Close = CType(MainTable(0).Row("Close"), Double)
                 MDay_Open = CType(MainTable(0).Row("Open"), Double)
                 ' A flat bar (high equals low) gives no range, so the previous session's high, low
-                ' and open are folded in. This needs at least two history rows. Example: day 0
+                ' and open are folded in, when there is a previous session. Example: day 0
                 ' high=low=30 and day 1 high 31, low 29 give LP 31 and TC 29.
-                If LP = TC Then
+                If LP = TC AndAlso MainTable.Count > 1 Then
                     LP = Math.Max(MainTable.Item(1).Row("high"), MainTable.Item(0).Row("high"))
                     TC = Math.Min(MainTable.Item(1).Row("low"), MainTable.Item(0).Row("low"))
                     MDay_Open = CType(MainTable(1).Row("Open"), Double)
@@ -86,7 +86,7 @@ Partial Public Class DataFormat
                 tmpDr.Item(0) = RSTable(I).Row("CodeID")
                 tmpDr.Item(1) = RSTable(I).Row("Company")
                 tmpDr.Item(2) = LiveDataView.Item(0).Row("pr")
-                If ShowEO(tmpDr.Item(1), LC, MainTable(0).Row("open"), LP, TC, MainTable(0).Row("Close"), _
+                If ShowEO(tmpDr.Item(1), LC, MDay_Open, LP, TC, MainTable(0).Row("Close"), _
                         RSTable(I).Row("P"), GetL3(Price, Range), GetL4(Price, Range), Math.Max(RSTable(I).Row("R1"), GetH3(Price, Range)), RSTable(I).Row("MainDayTrend")) = True Then
                     tmpDr.Item(3) = "شراء"
                     ' P is the higher of the midpoint (P + L3) / 2 and L3 - 1. The L3 column gets

@@ -43,9 +43,9 @@ Partial Public Class DataFormat
                 ' single quote would break the filter expression.
                 PriceData.BasicData.RowFilter = "CodeID='" & PriceData.RSTable(i).Row("CodeID") & "'"
                 LiveDataView.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+                If LiveDataView.Count = 0 Then Continue For
                 ' Before the end of day the open is rebuilt as price minus change, e.g. pr 25.4
-                ' and ch 0.6 give 24.8. Every listed code needs at least one live row, or index 0
-                ' throws.
+                ' and ch 0.6 give 24.8. A code with no live row is left out.
                 If PriceData.EndDay Then
                     Open = LiveDataView(0).Row("pr")
                 Else
@@ -59,8 +59,8 @@ Partial Public Class DataFormat
                 Close = PriceData.MainTable(0).Row("Close")
                 D3 = PriceData.MainTable(0).Row("Open")
                 ' A latest bar with high equal to low has no range, so the previous session is
-                ' merged in. This needs at least two rows for the ticker.
-                If High = Low Then
+                ' merged in, when the ticker has a previous session.
+                If High = Low AndAlso PriceData.MainTable.Count > 1 Then
                     High = Math.Max(PriceData.MainTable(1).Row("high"), PriceData.MainTable(0).Row("high"))
                     Low = Math.Min(PriceData.MainTable(1).Row("low"), PriceData.MainTable(0).Row("low"))
                     D3 = PriceData.MainTable(1).Row("Open")
@@ -159,6 +159,7 @@ Partial Public Class DataFormat
             If PriceData.RSTable(i).Row("CodeID") <> "TASI" Then
                 PriceData.BasicData.RowFilter = "CodeID='" & PriceData.RSTable(i).Row("CodeID") & "'"
                 LiveDataView.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+                If LiveDataView.Count = 0 Then Continue For
                 If PriceData.EndDay Then ' if it is end Day
                     Open = LiveDataView(0).Row("pr")
                 Else
@@ -282,6 +283,7 @@ Partial Public Class DataFormat
             NewRow = ResTable.NewRow
             PriceData.BasicData.RowFilter = "CodeID='" & PriceData.RSTable(i).Row("CodeID") & "'"
             LiveDataView.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+            If LiveDataView.Count = 0 Then Continue For
             If PriceData.EndDay Then
                 Open = LiveDataView(0).Row("pr")
             Else

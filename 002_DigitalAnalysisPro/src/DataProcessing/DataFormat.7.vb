@@ -26,6 +26,7 @@ Partial Public Class DataFormat
             R1 = output.NewRow
             PriceData.BasicData.RowFilter = "CodeID='" & PriceData.RSTable(R).Row("CodeID") & "'"
             mgView.RowFilter = "Code='" & PriceData.RSTable(R).Row("CodeID") & "'"
+            If mgView.Count = 0 Then Continue For
 
             If PriceData.EndDay Then
                 currprice = mgView(0).Row("pr")
@@ -97,6 +98,7 @@ Partial Public Class DataFormat
             R1 = output.NewRow
             PriceData.BasicData.RowFilter = "CodeID='" & PriceData.RSTable(R).Row("CodeID") & "'"
             mgView.RowFilter = "Code='" & PriceData.RSTable(R).Row("CodeID") & "'"
+            If mgView.Count = 0 Then Continue For
 
             If PriceData.EndDay Then
                 currprice = mgView(0).Row("pr")
@@ -167,10 +169,12 @@ Partial Public Class DataFormat
         outputTable.Columns.Add("NEXT_S", Type.GetType("System.Double"))
         outputTable.Columns.Add("Stop", Type.GetType("System.Double"))
         ' With no rows returned, the table comes back with its columns but empty.
+        Try
         If _reader.HasRows Then
             While _reader.Read()
                 PriceData.BasicData.RowFilter = "CodeID='" & _reader(0) & "'"
                 mogView.RowFilter = "Code='" & _reader(0) & "'"
+                If mogView.Count = 0 Then Continue While
                 P_view.RowFilter = "CodeID='" & _reader(0) & "'"
                 PriceData.MainTable.RowFilter = "ticker='" & _reader(0) & "'"
                 PriceData.MainTable.Sort = "Date Desc"
@@ -179,8 +183,8 @@ Partial Public Class DataFormat
                 Dim Prev_Close As Double = CDbl(PriceData.MainTable.Item(0).Row.Item("Close"))
                 Dim Prev_Open As Double = CDbl(PriceData.MainTable.Item(0).Row.Item("Open"))
                 ' A flat latest bar would give a zero range, so it is widened with the previous
-                ' bar. This path needs at least two history rows for the ticker.
-                If HIGH = LOW Then
+                ' bar, when the ticker has one.
+                If HIGH = LOW AndAlso PriceData.MainTable.Count > 1 Then
                     HIGH = Math.Max(PriceData.MainTable.Item(1).Row.Item("high"), PriceData.MainTable.Item(0).Row.Item("high"))
                     LOW = Math.Min(PriceData.MainTable.Item(1).Row.Item("low"), PriceData.MainTable.Item(0).Row.Item("low"))
                     Prev_Open = CDbl(PriceData.MainTable.Item(1).Row.Item("Open"))
@@ -211,7 +215,9 @@ Partial Public Class DataFormat
                 outputTable.Rows.Add(Newrow)
             End While
         End If
-        _reader.Close()
+        Finally
+            _reader.Close()
+        End Try
         Return outputTable
     End Function
 End Class

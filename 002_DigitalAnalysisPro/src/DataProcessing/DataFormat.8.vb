@@ -35,6 +35,7 @@ Partial Public Class DataFormat
         dataTable.Columns.Add("Stop", Type.GetType("System.Double"))
         dataTable.Columns.Add("Best", Type.GetType("System.Double"))
         ' When the procedure returns no rows, the empty table is returned with its columns.
+        Try
         If Reader.HasRows Then
             Dim Row As DataRow
             Dim High, Low, Close, Open, Pivot, Rng As Double
@@ -42,11 +43,12 @@ Partial Public Class DataFormat
 
             While Reader.Read()
 
-                ' Each code from the procedure must have rows in 1.txt, the pivot table and the
-                ' price history, or the (0) lookups fail. These shared views keep the last code's
-                ' filter and sort after the loop.
+                ' Each code from the procedure must have rows in the pivot table and the price
+                ' history, or the (0) lookups fail; one with no row in 1.txt is left out. These
+                ' shared views keep the last code's filter and sort after the loop.
                 PriceData.BasicData.RowFilter = "CodeID='" & Reader(0) & "'"
                 R1DT.RowFilter = "Code='" & Reader(0) & "'"
+                If R1DT.Count = 0 Then Continue While
                 PivodDT.RowFilter = "CodeID='" & Reader(0) & "'"
 
                 PriceData.MainTable.RowFilter = "ticker='" & Reader(0) & "'"
@@ -58,9 +60,8 @@ Partial Public Class DataFormat
                 Close = PriceData.MainTable(0).Row.Item("Close")
                 Open = PriceData.MainTable(0).Row.Item("Open")
                 ' A day with no range takes the wider high and low of the last two rows and the
-                ' earlier Open, while Close stays today's. Such a code needs at least two history
-                ' rows.
-                If High = Low Then
+                ' earlier Open, while Close stays today's, when the code has an earlier row.
+                If High = Low AndAlso PriceData.MainTable.Count > 1 Then
                     High = Max(PriceData.MainTable(1).Row.Item("high"), PriceData.MainTable(0).Row.Item("high"))
                     Low = Min(PriceData.MainTable(1).Row.Item("low"), PriceData.MainTable(0).Row.Item("low"))
                     Open = PriceData.MainTable(1).Row.Item("Open")
@@ -101,7 +102,9 @@ Partial Public Class DataFormat
 
             End While
         End If
-        Reader.Close()
+        Finally
+            Reader.Close()
+        End Try
         Return dataTable
     End Function
 

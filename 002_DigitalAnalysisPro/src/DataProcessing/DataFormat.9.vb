@@ -66,7 +66,7 @@ Partial Public Class DataFormat
         dr(0) = pr
         ' Example: pr=50, Y=45 and Z=100 give 500.
         dr(1) = ((pr - Y) * Z)
-        Dim next_r As String = Formulas.GetNext_R(CInt(pr), dv(0).Row("S1"), dv(0).Row("S2"), _
+        Dim next_r As Object = Formulas.GetNext_R(pr, dv(0).Row("S1"), dv(0).Row("S2"), _
                                                            dv(0).Row("S3"), dv(0).Row("S4"), _
                                                            dv(0).Row("R1"), dv(0).Row("R2"), _
                                                            dv(0).Row("R3"), dv(0).Row("R4"), _
@@ -127,7 +127,7 @@ Partial Public Class DataFormat
         Dim Low As New System.Collections.ArrayList
         Dim close As Double
         ' Rows are in date order. With exactly 5 rows the fifth close is used. Otherwise the loop
-        ' stops at the sixth row, and with fewer rows close stays 0. No rows at all makes
+        ' stops at the sixth row, and with fewer rows the last close is used. No rows at all makes
         ' High(High.Count - 1) throw.
         For i As Short = 0 To CType(dv.Count - 1, Int16)
             High.Add(dv(i).Row("High"))
@@ -138,7 +138,7 @@ Partial Public Class DataFormat
                     Exit For
                 End If
             Else
-                If i = 5 Then
+                If i = 5 OrElse i = dv.Count - 1 Then
                     close = dv(i).Row("close")
                     Exit For
                 End If
@@ -150,11 +150,11 @@ Partial Public Class DataFormat
         Dim w_high As Double = High(High.Count - 1)
         Dim w_low As Double = Low(0)
         Dim w_range As Double = w_high - w_low
-        ' Example: high 110, low 90 and close 100 give range 20, L5 94.5, pivot 100, S1 80, S2 60
-        ' and S3 40.
+        ' Example: high 110, low 90 and close 100 give range 20, L5 94.5, pivot 100, R1 110, S1 80,
+        ' S2 60 and S3 40.
         Dim w_L5 As Double = close - ((w_range * 1.1) / 4)
         Dim w_Pivot As Double = (w_high + w_low + close) / 3
-        Dim W_R1 As Double = 2 * w_Pivot - w_high
+        Dim W_R1 As Double = 2 * w_Pivot - w_low
         Dim w_S1 As Double = w_Pivot - w_range
         Dim w_S2 As Double = w_Pivot - w_range * 2
         Dim w_S3 As Double = w_Pivot - w_range * 3

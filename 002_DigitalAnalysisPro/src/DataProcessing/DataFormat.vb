@@ -70,9 +70,9 @@ Partial Public Class DataFormat
                 TodayPrice = DataView2.Item(DataView2.Count - 1).Item("high")
                 LastPrice = DataView2.Item(DataView2.Count - 1).Item("low")
                 ' On a day where high equals low, the range would be zero. This branch widens it
-                ' across the last two days and takes the previous day's open, so a ticker needs at
-                ' least two history rows here.
-                If TodayPrice = LastPrice Then
+                ' across the last two days and takes the previous day's open, when the ticker has a
+                ' previous day.
+                If TodayPrice = LastPrice AndAlso DataView2.Count > 1 Then
                     Intraday = DataView2.Item(DataView2.Count - 2).Item("open")
                     H = Math.Max(DataView2.Item(DataView2.Count - 2).Item("high"), DataView2.Item(DataView2.Count - 1).Item("high"))
                     L = Math.Min(DataView2.Item(DataView2.Count - 2).Item("low"), DataView2.Item(DataView2.Count - 1).Item("low"))
@@ -135,7 +135,7 @@ Partial Public Class DataFormat
 
     ''' <summary>
     ''' Builds the live view. It needs PriceData.RSTable and MainTable to be filled first, and every
-    ''' stock needs a history row and a row in 1.txt; otherwise Item(0) throws.
+    ''' stock needs a history row, or Item(0) throws; a stock with no row in 1.txt is left out.
     ''' </summary>
     Public Shared Function GTable() As DataTable
         Dim LastPrice As Double
@@ -168,8 +168,8 @@ Partial Public Class DataFormat
         Dim High_ As Double
         Dim Low_ As Double
         Dim Open_ As Double
-        Dim result As String
-        Dim result2 As String
+        Dim result As Object
+        Dim result2 As Object
         Dim X As Single
         For K = 0 To PriceData.RSTable.Count - 1
             PriceData.MainTable.RowFilter = "ticker='" & PriceData.RSTable.Item(K).Row.Item("CodeID") & "'"
@@ -180,7 +180,7 @@ Partial Public Class DataFormat
             Low_ = PriceData.MainTable.Item(0).Row.Item("low")
             LastPrice = PriceData.MainTable.Item(0).Row.Item("Close")
             Open_ = PriceData.MainTable.Item(0).Row.Item("Open")
-            If High_ = Low_ Then
+            If High_ = Low_ AndAlso PriceData.MainTable.Count > 1 Then
                 High_ = Math.Max(PriceData.MainTable.Item(1).Row.Item("high"), PriceData.MainTable.Item(0).Row.Item("high"))
                 Low_ = Math.Min(PriceData.MainTable.Item(1).Row.Item("low"), PriceData.MainTable.Item(0).Row.Item("low"))
                 Open_ = PriceData.MainTable.Item(1).Row.Item("Open")
@@ -191,6 +191,7 @@ Partial Public Class DataFormat
             End If
             PriceRange = Formulas.GetRange(High_, Low_)
             DataView1.RowFilter = "Code='" & PriceData.RSTable.Item(K).Row.Item("CodeID") & "'"
+            If DataView1.Count = 0 Then Continue For
             R = T.NewRow
             R.Item(0) = PriceData.RSTable.Item(K).Row.Item("CodeID")
             R.Item(1) = PriceData.RSTable.Item(K).Row.Item("Company")
@@ -198,10 +199,10 @@ Partial Public Class DataFormat
             R.Item(3) = DataView1.Item(0).Row.Item("ch")
             R.Item(9) = Math.Round(PriceData.RSTable.Item(K).Row.Item("P"), 2)
             R.Item(10) = Math.Round(Formulas.GetL4(LastPrice, PriceRange), 2)
-            ' This flags an exit when the live price is at or below L4, or exactly 0.5 away from
-            ' it. For example, with L4 = 20.00, a price of 20.50 or 19.80 exits and 20.40 does
-            ' not.
-            If Math.Abs(DataView1.Item(0).Row.Item("pr") - R.Item(10)) = 0.5 Or DataView1.Item(0).Row.Item("pr") <= R.Item(10) Then
+            ' This flags an exit when the live price is at or below L4, or 0.5 away from it to
+            ' two decimals. For example, with L4 = 20.00, a price of 20.50 or 19.80 exits and
+            ' 20.40 does not.
+            If Math.Round(Math.Abs(DataView1.Item(0).Row.Item("pr") - R.Item(10)), 2) = 0.5 Or DataView1.Item(0).Row.Item("pr") <= R.Item(10) Then
                 R.Item(11) = "خروج"
             Else
                 R.Item(11) = "----"

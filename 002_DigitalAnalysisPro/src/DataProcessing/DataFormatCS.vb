@@ -41,9 +41,10 @@ Namespace DataProcessing
             For i = 0 To PriceData.RSTable.Count - 1
                 If PriceData.RSTable(i).Row("CodeID") <> "TASI" Then
                     dr = dtState.NewRow
-                    ' RT(0) throws when the live file has no row for this code. A code holding a
-                    ' single quote would break the filter expression.
+                    ' A code with no row in the live file is left out. A code holding a single
+                    ' quote would break the filter expression.
                     RT.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+                    If RT.Count = 0 Then Continue For
                     PriceData.MainTable.RowFilter = "ticker='" & PriceData.RSTable(i).Row("CodeID") & "'"
                     ' Descending date order puts the latest session at index 0.
                     PriceData.MainTable.Sort = "Date Desc"
@@ -181,6 +182,7 @@ Namespace DataProcessing
             JPCandles.Columns.Add("Type", GetType(Int16))
             For i = 0 To PriceData.RSTable.Count - 1
                 RT.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+                If RT.Count = 0 Then Continue For
                 ' Price minus change gives the prior close implied by the live quote, e.g. pr
                 ' 30.50 and ch 0.50 give 30.00.
                 L = RT(0).Row("pr") - RT(0).Row("ch")
@@ -235,6 +237,7 @@ Namespace DataProcessing
             For i = 0 To PriceData.RSTable.Count - 1
                 If PriceData.RSTable(i).Row("CodeID") <> "TASI" Then
                     RT.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
+                    If RT.Count = 0 Then Continue For
                     PriceData.MainTable.RowFilter = "ticker='" & PriceData.RSTable(i).Row("CodeID") & "'"
                     PriceData.MainTable.Sort = "Date Desc"
                     rw = Monitoring_DT.NewRow
@@ -288,8 +291,7 @@ Namespace DataProcessing
             Dim Sum100 As Double
             Dim C As Int16
 
-            ' The comparison runs after each pass. On the first pass Sum100 is still 0, so any
-            ' positive Sum50 already adds one.
+            ' The two averages are compared once both passes have run.
             For k = 1 To 2
                 Select Case k
                     Case 1
@@ -307,7 +309,7 @@ Namespace DataProcessing
                         Next
                         Sum100 = Math.Round(Sum100 / dv.Count)
                 End Select
-                If Sum50 > Sum100 Then
+                If k = 2 AndAlso Sum50 > Sum100 Then
                     C = C + 1
                 End If
             Next
@@ -318,7 +320,7 @@ Namespace DataProcessing
             ' divides to infinity and scores.
             If Vol / NS > 0.05 Then C = C + 1
 
-            ' C ranges from 0 to 5. A score of 0 or 5 matches no case, so the function returns
+            ' C ranges from 0 to 4. A score of 0 matches no case, so the function returns
             ' Nothing.
             Select Case C
                 Case 1

@@ -25,6 +25,7 @@ Public Class DataSource
         dsTemp.Namespace = "Tadawl"
         dsTemp.Tables.Add("HistoryPrice")
         oSR = New StreamReader(strFilePath)
+        Try
         oSR.BaseStream.Seek(0, SeekOrigin.Begin)
         Dim line As String = oSR.ReadLine()
 
@@ -50,7 +51,9 @@ Public Class DataSource
             iCnt = 0
             dtTemp.Rows.Add(drTemp)
         End While
-        oSR.Close()
+        Finally
+            oSR.Close()
+        End Try
         GetLiveDataFromTextFile = dsTemp.Tables(0)
 
     End Function
@@ -150,6 +153,7 @@ GG:
         dsTemp.Tables.Add("HistoryPrice")
 
         oSR = New StreamReader(strFilePath)
+        Try
         oSR.BaseStream.Seek(0, SeekOrigin.Begin)
         Dim line As String = oSR.ReadLine()
 
@@ -188,7 +192,9 @@ GG:
             dtTemp.Rows.Add(drTemp)
 GG:
         End While
-        oSR.Close()
+        Finally
+            oSR.Close()
+        End Try
         lastDateNumCandle = dsTemp.Tables(0).Rows.Count
         If lastDateNumCandle = Numday Then
             Return True
