@@ -1,6 +1,0 @@
-Partial Public Class StockFrm
-
-    Inherits System.Windows.Forms.Form
-
-
-End Class
