@@ -4,7 +4,7 @@ Imports DevExpress.Utils.Controls
 Imports DevExpress.XtraEditors
 Imports Xunit
 
-''' <summary>001: the About dialogs (no licence installed) and XtraForm.</summary>
+''' <summary>DevExpress/src: the About dialogs (no licence installed) and XtraForm.</summary>
 Public Class AboutTests
 
     <Fact>

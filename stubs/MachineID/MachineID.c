@@ -1,6 +1,6 @@
 /* Stand-in for MachineID.dll, the native library whose GetMachineID the program's Client declares
    (MachineInfo): it returns this machine's id, read from /etc/machine-id, in memory from malloc,
-   which Mono frees after marshalling the string. Built by 002's project with gcc. */
+   which Mono frees after marshalling the string. Built by the program's project with gcc. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress skin registry that 001's XtraForm reads. No skin exists here: form
+' Stand-in for the DevExpress skin registry that the XtraForm of DevExpress/src reads. No skin exists here: form
 ' skins are off, and a skin's elements carry no colours of their own.
 Imports DevExpress.LookAndFeel
 

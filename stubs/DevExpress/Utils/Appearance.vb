@@ -1,5 +1,5 @@
 ' Stand-in for the DevExpress appearance types (AppearanceObject and its options), shared by the
-' grid stand-in and the library parts that 001_DevExpress calls. Only the members that callers use.
+' grid stand-in and the library parts that DevExpress/src calls. Only the members that callers use.
 Namespace DevExpress.Utils
 
     Public Enum HorzAlignment

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress control helper that 001's XtraForm uses: it holds a control's
+' Stand-in for the DevExpress control helper that the XtraForm of DevExpress/src uses: it holds a control's
 ' appearance and look-and-feel and reports their changes back to the control.
 Imports DevExpress.LookAndFeel
 

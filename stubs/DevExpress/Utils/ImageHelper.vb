@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress image helpers that 001's About dialog uses: loading an image from an
+' Stand-in for the DevExpress image helpers that the About dialog of DevExpress/src uses: loading an image from an
 ' assembly's resources, and the ImageCollection type whose assembly holds the dialog's images.
 ' The library's artwork cannot be had here: a missing image gives a blank placeholder.
 Imports System.IO

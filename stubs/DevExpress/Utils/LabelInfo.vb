@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress info label that 001's About dialog shows: a row of text pieces,
+' Stand-in for the DevExpress info label that the About dialog of DevExpress/src shows: a row of text pieces,
 ' each in its own colour, wrapped word by word within the label; clickable pieces raise ItemClick.
 Imports System.Collections.ObjectModel
 Imports System.Text.RegularExpressions

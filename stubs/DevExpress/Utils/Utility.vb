@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress licence queries that 001's About dialog makes. No licence of that
+' Stand-in for the DevExpress licence queries that the About dialog of DevExpress/src makes. No licence of that
 ' library is installed here, so there is no serial, no user data, no edition and no product text.
 Imports DevExpress.Utils.About
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress group box that 001's About dialog builds for a registered product
+' Stand-in for the DevExpress group box that the About dialog of DevExpress/src builds for a registered product
 ' list: a panel with a border and its Text as a header above its children.
 Imports DevExpress.LookAndFeel
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress skin painter of a form's title bar and border, which 001's XtraForm
+' Stand-in for the DevExpress skin painter of a form's title bar and border, which the XtraForm of DevExpress/src
 ' creates only while a skin is active. No skin exists here: the painter leaves every message and
 ' all painting to the form.
 Namespace DevExpress.Skins.XtraForm

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress product description that 001's About dialog shows: the product
+' Stand-in for the DevExpress product description that the About dialog of DevExpress/src shows: the product
 ' kinds, release stages, and the details of one product.
 Namespace DevExpress.Utils.About
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress drawing helpers that 001's About dialog uses: GraphicsCache (the
+' Stand-in for the DevExpress drawing helpers that the About dialog of DevExpress/src uses: GraphicsCache (the
 ' Graphics of one paint) and GraphicsInfo (a Graphics to measure with when none is given).
 Namespace DevExpress.Utils.Drawing
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress Windows XP theme painter that 001's XtraForm calls. Window themes
+' Stand-in for the DevExpress Windows XP theme painter that the XtraForm of DevExpress/src calls. Window themes
 ' (uxtheme) are Windows only; under Mono and X11 a window has no theme to reset or disable.
 Namespace DevExpress.Utils.WXPaint
 

@@ -1,6 +1,6 @@
 Imports DevExpress.Utils.About
 
-''' <summary>Opens 001's About dialog for the XtraEditors product, then, once it is closed
+''' <summary>Opens the About dialog of DevExpress/src for the XtraEditors product, then, once it is closed
 ''' (Escape or the close box), the products' About dialog.</summary>
 Module Program
     <STAThread>
