@@ -50,17 +50,17 @@ Partial Class Feb
         '
         'GridColumn6
         '
-        Me.GridColumn6.Appearance.Cell.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.GridColumn6.Appearance.Cell.BorderColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.GridColumn6.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn6.Appearance.Cell.ForeColor = System.Drawing.Color.Black
-        Me.GridColumn6.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn6.Appearance.Cell.Options.UseBorderColor = True
-        Me.GridColumn6.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn6.Appearance.Cell.Options.UseForeColor = True
-        Me.GridColumn6.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn6.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn6.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn6.AppearanceCell.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GridColumn6.AppearanceCell.BorderColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridColumn6.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn6.AppearanceCell.ForeColor = System.Drawing.Color.Black
+        Me.GridColumn6.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn6.AppearanceCell.Options.UseBorderColor = True
+        Me.GridColumn6.AppearanceCell.Options.UseFont = True
+        Me.GridColumn6.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn6.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn6.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn6.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn6.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn6.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn6.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -78,11 +78,11 @@ Partial Class Feb
         '
         'GridColumn11
         '
-        Me.GridColumn11.Appearance.Cell.BackColor = System.Drawing.Color.Azure
-        Me.GridColumn11.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn11.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn11.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.GridColumn11.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn11.AppearanceCell.BackColor = System.Drawing.Color.Azure
+        Me.GridColumn11.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn11.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn11.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridColumn11.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn11.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn11.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn11.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -100,11 +100,11 @@ Partial Class Feb
         '
         'GridColumn12
         '
-        Me.GridColumn12.Appearance.Cell.BackColor = System.Drawing.Color.Azure
-        Me.GridColumn12.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn12.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn12.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn12.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn12.AppearanceCell.BackColor = System.Drawing.Color.Azure
+        Me.GridColumn12.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn12.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn12.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn12.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn12.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn12.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn12.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -264,13 +264,13 @@ Partial Class Feb
         '
         'GridColumn1
         '
-        Me.GridColumn1.Appearance.Cell.BackColor = System.Drawing.Color.Lavender
-        Me.GridColumn1.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn1.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn1.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn1.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn1.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn1.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn1.AppearanceCell.BackColor = System.Drawing.Color.Lavender
+        Me.GridColumn1.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn1.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn1.AppearanceCell.Options.UseFont = True
+        Me.GridColumn1.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn1.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn1.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn1.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn1.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn1.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -288,13 +288,13 @@ Partial Class Feb
         '
         'GridColumn2
         '
-        Me.GridColumn2.Appearance.Cell.BackColor = System.Drawing.Color.Lavender
-        Me.GridColumn2.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn2.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn2.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn2.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn2.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn2.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn2.AppearanceCell.BackColor = System.Drawing.Color.Lavender
+        Me.GridColumn2.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn2.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn2.AppearanceCell.Options.UseFont = True
+        Me.GridColumn2.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn2.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn2.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn2.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -312,11 +312,11 @@ Partial Class Feb
         '
         'GridColumn4
         '
-        Me.GridColumn4.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn4.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn4.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn4.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn4.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn4.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn4.AppearanceCell.Options.UseFont = True
+        Me.GridColumn4.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn4.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn4.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn4.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn4.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn4.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -334,15 +334,15 @@ Partial Class Feb
         '
         'GridColumn5
         '
-        Me.GridColumn5.Appearance.Cell.BackColor = System.Drawing.Color.White
-        Me.GridColumn5.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn5.Appearance.Cell.ForeColor = System.Drawing.Color.Black
-        Me.GridColumn5.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn5.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn5.Appearance.Cell.Options.UseForeColor = True
-        Me.GridColumn5.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn5.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn5.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn5.AppearanceCell.BackColor = System.Drawing.Color.White
+        Me.GridColumn5.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn5.AppearanceCell.ForeColor = System.Drawing.Color.Black
+        Me.GridColumn5.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn5.AppearanceCell.Options.UseFont = True
+        Me.GridColumn5.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn5.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn5.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn5.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn5.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn5.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn5.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -360,15 +360,15 @@ Partial Class Feb
         '
         'GridColumn7
         '
-        Me.GridColumn7.Appearance.Cell.BorderColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.GridColumn7.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GridColumn7.Appearance.Cell.ForeColor = System.Drawing.Color.Black
-        Me.GridColumn7.Appearance.Cell.Options.UseBorderColor = True
-        Me.GridColumn7.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn7.Appearance.Cell.Options.UseForeColor = True
-        Me.GridColumn7.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn7.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn7.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn7.AppearanceCell.BorderColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridColumn7.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridColumn7.AppearanceCell.ForeColor = System.Drawing.Color.Black
+        Me.GridColumn7.AppearanceCell.Options.UseBorderColor = True
+        Me.GridColumn7.AppearanceCell.Options.UseFont = True
+        Me.GridColumn7.AppearanceCell.Options.UseForeColor = True
+        Me.GridColumn7.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn7.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn7.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn7.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn7.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn7.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -386,11 +386,11 @@ Partial Class Feb
         '
         'GridColumn9
         '
-        Me.GridColumn9.Appearance.Cell.BackColor = System.Drawing.Color.NavajoWhite
-        Me.GridColumn9.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn9.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn9.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.GridColumn9.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn9.AppearanceCell.BackColor = System.Drawing.Color.NavajoWhite
+        Me.GridColumn9.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn9.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn9.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.GridColumn9.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn9.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn9.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn9.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -408,11 +408,11 @@ Partial Class Feb
         '
         'GridColumn10
         '
-        Me.GridColumn10.Appearance.Cell.BackColor = System.Drawing.Color.NavajoWhite
-        Me.GridColumn10.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn10.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn10.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.GridColumn10.Appearance.Cell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.GridColumn10.AppearanceCell.BackColor = System.Drawing.Color.NavajoWhite
+        Me.GridColumn10.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn10.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn10.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn10.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.GridColumn10.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn10.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn10.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -430,12 +430,12 @@ Partial Class Feb
         '
         'GridColumn13
         '
-        Me.GridColumn13.Appearance.Cell.BackColor = System.Drawing.Color.Lavender
-        Me.GridColumn13.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
-        Me.GridColumn13.Appearance.Cell.Options.UseBackColor = True
-        Me.GridColumn13.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn13.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn13.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn13.AppearanceCell.BackColor = System.Drawing.Color.Lavender
+        Me.GridColumn13.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridColumn13.AppearanceCell.Options.UseBackColor = True
+        Me.GridColumn13.AppearanceCell.Options.UseFont = True
+        Me.GridColumn13.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn13.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn13.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn13.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn13.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
@@ -452,10 +452,10 @@ Partial Class Feb
         '
         'GridColumn14
         '
-        Me.GridColumn14.Appearance.Cell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
-        Me.GridColumn14.Appearance.Cell.Options.UseFont = True
-        Me.GridColumn14.Appearance.Cell.Options.UseTextOptions = True
-        Me.GridColumn14.Appearance.Cell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn14.AppearanceCell.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.GridColumn14.AppearanceCell.Options.UseFont = True
+        Me.GridColumn14.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn14.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn14.AppearanceHeader.Options.UseTextOptions = True
         Me.GridColumn14.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.GridColumn14.AppearanceHeader.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap

@@ -13,15 +13,9 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property AllowFilter As Boolean = True
     End Class
 
-    Public Class GridColumnAppearances
-        Public ReadOnly Property Cell As New DevExpress.Utils.AppearanceObject
-        Public ReadOnly Property Header As New DevExpress.Utils.AppearanceObject
-    End Class
-
     Public Class GridColumn
         Private _visibleIndex As Integer = -1
 
-        Public ReadOnly Property Appearance As New GridColumnAppearances
         Public Property Caption As String = ""
         Public Property FieldName As String = ""
         Public Property Name As String = ""
@@ -29,17 +23,8 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
         Public Property Width As Integer = 75
 
-        Public ReadOnly Property AppearanceCell As DevExpress.Utils.AppearanceObject
-            Get
-                Return Appearance.Cell
-            End Get
-        End Property
-
-        Public ReadOnly Property AppearanceHeader As DevExpress.Utils.AppearanceObject
-            Get
-                Return Appearance.Header
-            End Get
-        End Property
+        Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceHeader As New DevExpress.Utils.AppearanceObject
 
         ''' <summary>Shown when VisibleIndex is 0 or more; showing a hidden column puts it last.</summary>
         Public Property Visible As Boolean
