@@ -71,7 +71,7 @@ Namespace XtraEditors
             End Get
         End Property
 
-        Private ReadOnly Property All As System.Windows.Forms.Control Implements IDXControl.Control
+        Private ReadOnly Property IDXControl_Control As System.Windows.Forms.Control Implements IDXControl.Control
             Get
                 Return Me
             End Get
@@ -105,7 +105,7 @@ Namespace XtraEditors
         Private Sub OnAppearanceChanged(ByVal sender As Object) Implements IDXControl.OnAppearanceChanged
             OnAppearance_Changed(sender)
         End Sub
-        Private ReadOnly Property Cloned() As Boolean Implements DevExpress.LookAndFeel.ISupportLookAndFeel.IgnoreChildren
+        Private ReadOnly Property IgnoreChildren() As Boolean Implements DevExpress.LookAndFeel.ISupportLookAndFeel.IgnoreChildren
             Get
                 Return False
             End Get
@@ -424,8 +424,7 @@ Namespace XtraEditors
             ' overrides them. Without a skin, BackColor falls back to SystemColors.Control.
             Dim res As Utils.AppearanceDefault = New Utils.AppearanceDefault(SystemColors.ControlText, SystemColors.Control)
             If LookAndFeel IsNot Nothing AndAlso LookAndFeel.ActiveStyle = ActiveLookAndFeelStyle.Skin Then
-                Dim skin As DevExpress.Skins.SkinElement = GetSkin()
-                skin.Apply(res)
+                GetSkin().Apply(res)
             End If
             Return res
         End Function
@@ -474,7 +473,7 @@ Namespace XtraEditors
         ''' Reads the non-public ContainerControl field "focusedControl" by reflection. The result
         ''' may be Nothing, and every caller must allow for that.
         ''' </summary>
-        Private Shared Function GetFocucedControlAccessor() As System.Reflection.FieldInfo
+        Private Shared Function GetFocusedControlAccessor() As System.Reflection.FieldInfo
             Try
                 Return GetType(ContainerControl).GetField("focusedControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Catch
@@ -520,7 +519,7 @@ Namespace XtraEditors
 
             Dim focusedControl As System.Windows.Forms.Control = MyBase.ActiveControl
             If focusedControl Is Nothing Then Return
-            If focucedControlAccessor IsNot Nothing AndAlso focucedControlAccessor.GetValue(Me) IsNot Nothing Then Return
+            If focusedControlAccessor IsNot Nothing AndAlso focusedControlAccessor.GetValue(Me) IsNot Nothing Then Return
 
             ' The temporary control must be parented and shown to be selectable. Zero bounds keep
             ' it invisible, and End Using disposes it.
@@ -545,7 +544,7 @@ Namespace XtraEditors
         ''' <summary>
         ''' Looked up once for all instances.
         ''' </summary>
-        Private Shared focucedControlAccessor As System.Reflection.FieldInfo = GetFocucedControlAccessor()
+        Private Shared focusedControlAccessor As System.Reflection.FieldInfo = GetFocusedControlAccessor()
 
 
         ''' <summary>

@@ -21,8 +21,8 @@ Namespace Utils.About
         ''' in Finally.
         ''' </summary>
         Private Shared Sub CheckDPI(ByVal g As Graphics)
-            If _checkDpi Then Return
-            _checkDpi = True
+            If _dpiChecked Then Return
+            _dpiChecked = True
             Dim gi As DevExpress.Utils.Drawing.GraphicsInfo = New DevExpress.Utils.Drawing.GraphicsInfo()
             Try
                 g = gi.AddGraphics(g)
@@ -45,13 +45,13 @@ Namespace Utils.About
             Return New Font(appearance.Font.FontFamily, appearance.Font.Size * sc)
         End Function
 
-        Private Shared _checkDpi As Boolean = False
+        Private Shared _dpiChecked As Boolean = False
 #End Region
 
         ''' <summary>
         ''' Invokes the AboutForm containing the Product Information
         ''' </summary>
-        ''' <param name="type">A product formId, which is contained in the sa assembly.</param>
+        ''' <param name="type">A type from the product's assembly; that assembly's version is shown.</param>
         ''' <param name="kind">A product type, which should be indicated in the form's visual characteristics: image, serial number, etc.</param>
         Public Shared Sub Show(ByVal type As Type, ByVal kind As ProductKind)
             Show(New ProductInfo(kind.ToString, type, kind))
@@ -59,7 +59,7 @@ Namespace Utils.About
         ''' <summary>
         ''' Invokes the AboutForm containing the Product Information
         ''' </summary>
-        ''' <param name="type">A product formId, which is contained in the sa assembly.</param>
+        ''' <param name="type">A type from the product's assembly; that assembly's version is shown.</param>
         ''' <param name="kind">A product type, which should be indicated in the form's visual characteristics: image, serial number, etc.</param>
         ''' <param name="stage">The release stage of the product.</param>
         Public Shared Sub Show(ByVal type As Type, ByVal kind As ProductKind, ByVal stage As ProductInfoStage)
@@ -68,11 +68,11 @@ Namespace Utils.About
         ''' <summary>
         ''' Invokes the AboutForm containing the Product Information
         ''' </summary>
-        ''' <param name="info">A single parameter containing the product information, including: a product name, type, formId, etc.</param>
+        ''' <param name="info">A single parameter containing the product information, including: a product name, type, kind, etc.</param>
         Public Shared Sub Show(ByVal info As ProductInfo)
             ' Kinds without a logo go to AboutSN with the same details. A form shown with
             ' ShowDialog is not disposed on close, hence the explicit Dispose.
-            If Not UpdateInfo(info) Then
+            If Not HasLogo(info) Then
                 AboutSN.Show(info.Title, info.VersionType, info.Kind, info.Stage)
                 Return
             End If
@@ -81,18 +81,17 @@ Namespace Utils.About
             frm.Dispose()
         End Sub
 
-        Private Shared Function UpdateInfo(ByVal info As ProductInfo) As Boolean
+        Private Shared Function HasLogo(ByVal info As ProductInfo) As Boolean
             If info.Kind = ProductKind.Default Then Return False
             If GetImage(info) = "" Then Return False
             Return True
         End Function
         Private Shared Function GetImage(ByVal info As ProductInfo) As String
             ' products and imageNames are parallel arrays: the kind at index i uses the name at
-            ' index i. Kinds that are missing, or that map to "", yield "", and UpdateInfo then
+            ' index i. Kinds that are missing, or that map to "", yield "", and HasLogo then
             ' returns False.
             Dim index As Integer = Array.IndexOf(products, info.Kind)
-            Dim str As String = If(index >= 0 AndAlso index < imageNames.Length, imageNames(index), "")
-            Return str
+            Return If(index >= 0 AndAlso index < imageNames.Length, imageNames(index), "")
         End Function
         Private Shared products() As ProductKind = {ProductKind.Default, ProductKind.XtraGrid, ProductKind.XtraEditors, ProductKind.XtraBars, ProductKind.XtraPrintingSystem, ProductKind.XtraReports, ProductKind.XtraTreeList, ProductKind.XtraVGrid, _
             ProductKind.XtraNavBar, ProductKind.XtraPivotGrid, ProductKind.XtraScheduler, ProductKind.XtraCharts, ProductKind.XtraLayout, ProductKind.XPO, ProductKind.ASPxGrid, _
@@ -123,12 +122,12 @@ Namespace Utils.About
         ''' </summary>
         Private Const TrialVersion As String = "-- TRIAL VERSION --"
         Private Const CopyRightTemplate As String = "Copyright © 2000-{0} Example Software Inc." & ControlChars.CrLf & "ALL  RIGHTS  RESERVED."
-        Private Const Info1 As String = "Serial number: "
-        Private Const Info2 As String = "Visit us online at: "
+        Private Const SerialNumberCaption As String = "Serial number: "
+        Private Const VisitUsCaption As String = "Visit us online at: "
         Private Const Http As String = "www.vendor.example"
-        Private Const Info2_1 As String = "Knowledge base: "
+        Private Const KnowledgeBaseCaption As String = "Knowledge base: "
         Private Const HttpKb As String = "www.vendor.example/kb"
-        Private Const Info4 As String = ControlChars.CrLf & "If you have any questions regarding this product use, please feel free to visit our support center at: "
+        Private Const SupportCenterCaption As String = ControlChars.CrLf & "If you have any questions regarding this product use, please feel free to visit our support center at: "
         Private Const HttpSC As String = "www.vendor.example/sc"
         Private Const Email As String = "support@vendor.example"
         Protected Const HorzTextIndent As Integer = 12
@@ -200,7 +199,7 @@ Namespace Utils.About
             AddHandler label.ItemClick, AddressOf OnLabelClick
             UpdateLabelText()
         End Sub
-        Private Function GetProcessName(ByVal e As LabelInfoItemClickEventArgs) As String
+        Private Function GetLink(ByVal e As LabelInfoItemClickEventArgs) As String
             ' Matches displayed text exactly, so these constants must equal the texts added in
             ' UpdateLabelText.
             If e.InfoText.Text = Http Then Return "http://" + Http
@@ -232,7 +231,7 @@ Namespace Utils.About
             End If
         End Sub
         Private Sub OnLabelClick(ByVal sender As Object, ByVal e As LabelInfoItemClickEventArgs)
-            Dim link As String = GetProcessName(e)
+            Dim link As String = GetLink(e)
             If link Is Nothing Then
                 SerialMenu.Show(Me, PointToClient(MousePosition))
                 Return
@@ -289,10 +288,10 @@ Namespace Utils.About
         End Function
         ''' <summary>
         ''' Texts are added in display order, and each link text must stay equal to a constant
-        ''' matched in GetProcessName.
+        ''' matched in GetLink.
         ''' </summary>
         Protected Sub UpdateLabelText()
-            label.Texts.Add(Info1)
+            label.Texts.Add(SerialNumberCaption)
             If IsTrial Then
                 label.Texts.Add(Serial)
             Else
@@ -300,13 +299,13 @@ Namespace Utils.About
             End If
             label.Texts.Add(ControlChars.CrLf)
             label.Texts.Add("<BREAK>")
-            label.Texts.Add(Info2)
+            label.Texts.Add(VisitUsCaption)
             label.Texts.Add(Http, linkColor, True)
             label.Texts.Add(ControlChars.CrLf)
-            label.Texts.Add(Info2_1)
+            label.Texts.Add(KnowledgeBaseCaption)
             label.Texts.Add(HttpKb, linkColor, True)
             label.Texts.Add("<BREAK>")
-            label.Texts.Add(Info4)
+            label.Texts.Add(SupportCenterCaption)
             label.Texts.Add(HttpSC, linkColor, True)
         End Sub
 
@@ -343,8 +342,7 @@ Namespace Utils.About
         End Sub
         Protected Sub DrawVersion(ByVal cache As GraphicsCache)
             Dim ap As New AppearanceObject(versionAppearance)
-            Dim r As Rectangle = versionBounds
-            ap.DrawString(cache, Version, r)
+            ap.DrawString(cache, Version, versionBounds)
         End Sub
         Protected ReadOnly Property Version() As String
             Get
@@ -422,7 +420,7 @@ Namespace Utils.About
 
         Protected Overrides Sub CalcBounds()
             ' The group spans y 80 to 80 + 235 = 315, so a label at 329 leaves a 14-pixel gap.
-            CalcBounds(New Rectangle(140, 36, 200, 20), New Rectangle(12, 329, 0, 80))
+            CalcBounds(New Rectangle(140, 36, 200, 20), New Rectangle(HorzTextIndent, 329, 0, 80))
         End Sub
         Protected Shared Sub CalcVersion()
             ' Reset on each call, so a kind other than Pro or Ent shows no edition overlay.
