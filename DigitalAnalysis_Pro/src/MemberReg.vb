@@ -1,7 +1,5 @@
 Imports CLSys.Licence
 Imports CLSys.Licence.Client
-Imports CLSys.Licence.Keys
-Imports CLSys.Licence.Machine
 ''' <summary>
 ''' Sign-up form that shows the prices and accounts (Panel3), then the details form (Panel1), then
 ''' either the trial confirmation (Panel4) or the payment order (Panel2).

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Imports CLSys
-Imports CLSys.ConSys
 
 Namespace DataProcessing
 

@@ -1,7 +1,5 @@
 Imports System.Data.SqlClient
-Imports DigitalAnalysis_Pro.ASCDAL
 Imports DigitalAnalysis_Pro.DataProcessing.DataSource
-Imports DigitalAnalysis_Pro.TAIndicator
 Imports System.Math
 
 Namespace DataProcessing

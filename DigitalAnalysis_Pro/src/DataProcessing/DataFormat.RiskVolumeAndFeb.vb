@@ -1,5 +1,3 @@
-Imports DigitalAnalysis_Pro.DataTypes
-Imports DigitalAnalysis_Pro.CLsys
 
 Namespace DataProcessing
 Partial Public Class DataFormat

@@ -1,9 +1,7 @@
 Imports System.ComponentModel
-Imports DevExpress.Utils.Frames
 Imports DevExpress.Utils.Controls
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils.Drawing
-Imports DevExpress.Utils.Win
 Imports DevExpress.Utils
 Imports DevExpress.Internal
 
