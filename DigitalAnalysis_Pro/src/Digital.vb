@@ -49,96 +49,96 @@ Public Class Digital
         If Ch1.Checked = True Then
 
 
-            ' Stops the refresh that writes to mo's grid, because P_Ctrl is cleared and given obj
+            ' Stops the refresh that writes to mo's grid, because P_Ctrl is cleared and given Solution
             ' instead.
             Timer1.Enabled = False
             Dim Alist As ArrayList = DataFormat.GetLastWeekFormulas(X.SelectedValue)
-            Dim obj As New DigitalSolution
+            Dim Solution As New DigitalSolution
             ' A level is hidden when it is below half the live price. With a live price of 20,
             ' levels under 10 are hidden.
             If Math.Round(Alist.Item(1), 2) < DvLivePrice(0).Row("pr") / 2 Then
-                obj.lbl_1.Visible = False
+                Solution.lbl_1.Visible = False
             Else
-                obj.lbl_1.Visible = True
+                Solution.lbl_1.Visible = True
 
             End If
             If Math.Round(Alist.Item(3), 2) < DvLivePrice(0).Row("pr") / 2 Then
-                obj.lbl_2.Visible = False
+                Solution.lbl_2.Visible = False
             Else
-                obj.lbl_2.Visible = True
+                Solution.lbl_2.Visible = True
 
             End If
 
             If Math.Round(Alist.Item(4), 2) < DvLivePrice(0).Row("pr") / 2 Then
-                obj.lbl_3.Visible = False
+                Solution.lbl_3.Visible = False
             Else
-                obj.lbl_3.Visible = True
+                Solution.lbl_3.Visible = True
             End If
 
             If Math.Round(Alist.Item(5), 2) < DvLivePrice(0).Row("pr") / 2 Then
-                obj.lbl_4.Visible = False
+                Solution.lbl_4.Visible = False
             Else
-                obj.lbl_4.Visible = True
+                Solution.lbl_4.Visible = True
             End If
             If Math.Round(Alist.Item(6), 2) < DvLivePrice(0).Row("pr") / 2 Then
-                obj.lbl_5.Visible = False
+                Solution.lbl_5.Visible = False
             Else
-                obj.lbl_5.Visible = True
+                Solution.lbl_5.Visible = True
 
             End If
 
             ' Each click builds a new DigitalSolution, so the placeholders are still in its label
             ' text. With Z = 100, "3*Z" becomes 300 and "Rz" becomes 400.
-            obj.lbl_1.Text = obj.lbl_1.Text.Replace("WL3", " " & Math.Round(Alist.Item(1), 2) & " ")
-            obj.lbl_1.Text = obj.lbl_1.Text.Replace("3*Z", " " & 3 * Val(Z.Text) & " ")
-            obj.lbl_1.Text = obj.lbl_1.Text.Replace("Rz", " " & 3 * Val(Z.Text) + Val(Z.Text) & " ")
+            Solution.lbl_1.Text = Solution.lbl_1.Text.Replace("WL3", " " & Math.Round(Alist.Item(1), 2) & " ")
+            Solution.lbl_1.Text = Solution.lbl_1.Text.Replace("3*Z", " " & 3 * Val(Z.Text) & " ")
+            Solution.lbl_1.Text = Solution.lbl_1.Text.Replace("Rz", " " & 3 * Val(Z.Text) + Val(Z.Text) & " ")
 
-            obj.lbl_2.Text = obj.lbl_2.Text.Replace("WS1", " " & Math.Round(Alist.Item(3), 2) & " ")
-            obj.lbl_2.Text = obj.lbl_2.Text.Replace("5*Z", " " & 5 * Val(Z.Text) & " ")
-            obj.lbl_2.Text = obj.lbl_2.Text.Replace("8*Z+Z", " " & 8 * Val(Z.Text) + Val(Z.Text) & " ")
+            Solution.lbl_2.Text = Solution.lbl_2.Text.Replace("WS1", " " & Math.Round(Alist.Item(3), 2) & " ")
+            Solution.lbl_2.Text = Solution.lbl_2.Text.Replace("5*Z", " " & 5 * Val(Z.Text) & " ")
+            Solution.lbl_2.Text = Solution.lbl_2.Text.Replace("8*Z+Z", " " & 8 * Val(Z.Text) + Val(Z.Text) & " ")
 
-            obj.lbl_3.Text = obj.lbl_3.Text.Replace("WS2", " " & Math.Round(Alist.Item(4), 2) & " ")
-            obj.lbl_3.Text = obj.lbl_3.Text.Replace("11*Z", " " & 11 * Val(Z.Text) & " ")
-            obj.lbl_3.Text = obj.lbl_3.Text.Replace("19*Z+Z", " " & 19 * Val(Z.Text) + Val(Z.Text) & " ")
+            Solution.lbl_3.Text = Solution.lbl_3.Text.Replace("WS2", " " & Math.Round(Alist.Item(4), 2) & " ")
+            Solution.lbl_3.Text = Solution.lbl_3.Text.Replace("11*Z", " " & 11 * Val(Z.Text) & " ")
+            Solution.lbl_3.Text = Solution.lbl_3.Text.Replace("19*Z+Z", " " & 19 * Val(Z.Text) + Val(Z.Text) & " ")
 
-            obj.lbl_4.Text = obj.lbl_4.Text.Replace("WS3", " " & Math.Round(Alist.Item(5), 2) & " ")
-            obj.lbl_4.Text = obj.lbl_4.Text.Replace("23*Z", " " & 23 * Val(Z.Text) & " ")
-            obj.lbl_4.Text = obj.lbl_4.Text.Replace("42*Z+Z", " " & 42 * Val(Z.Text) + Val(Z.Text) & " ")
+            Solution.lbl_4.Text = Solution.lbl_4.Text.Replace("WS3", " " & Math.Round(Alist.Item(5), 2) & " ")
+            Solution.lbl_4.Text = Solution.lbl_4.Text.Replace("23*Z", " " & 23 * Val(Z.Text) & " ")
+            Solution.lbl_4.Text = Solution.lbl_4.Text.Replace("42*Z+Z", " " & 42 * Val(Z.Text) + Val(Z.Text) & " ")
 
-            obj.lbl_5.Text = obj.lbl_5.Text.Replace("WS4", " " & Math.Round(Alist.Item(6), 2) & " ")
-            obj.lbl_5.Text = obj.lbl_5.Text.Replace("47*Z", " " & 47 * Val(Z.Text) & " ")
-            obj.lbl_5.Text = obj.lbl_5.Text.Replace("89*Z+Z", " " & 89 * Val(Z.Text) + Val(Z.Text) & " ")
-            obj.lbl_WS2.Text = obj.lbl_WS2.Text.Replace("WS2", " " & Math.Round(Alist.Item(4), 2) & " ")
+            Solution.lbl_5.Text = Solution.lbl_5.Text.Replace("WS4", " " & Math.Round(Alist.Item(6), 2) & " ")
+            Solution.lbl_5.Text = Solution.lbl_5.Text.Replace("47*Z", " " & 47 * Val(Z.Text) & " ")
+            Solution.lbl_5.Text = Solution.lbl_5.Text.Replace("89*Z+Z", " " & 89 * Val(Z.Text) + Val(Z.Text) & " ")
+            Solution.lbl_WS2.Text = Solution.lbl_WS2.Text.Replace("WS2", " " & Math.Round(Alist.Item(4), 2) & " ")
             P_Ctrl.Dock = DockStyle.Fill
-            obj.Dock = DockStyle.Fill
+            Solution.Dock = DockStyle.Fill
             For Each c As Control In P_Ctrl.Controls.Cast(Of Control).ToArray()
                 c.Dispose()
             Next
             P_Ctrl.Controls.Clear()
-            P_Ctrl.Controls.Add(obj)
-            obj.Show()
+            P_Ctrl.Controls.Add(Solution)
+            Solution.Show()
         Else
             G_Los.Visible = True
         End If
     End Sub
     Private Sub OK1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK1.Click
-        ' This local M shadows the field. Me.M holds the quantity to sell, for example 0.5 × 200 =
+        ' Me.M holds the quantity to sell, for example 0.5 × 200 =
         ' 100.
-        Dim M As Single
+        Dim SellRatio As Single
         If r_1.Checked Then
-            M = 1
+            SellRatio = 1
         ElseIf R_75.Checked Then
-            M = 0.75
+            SellRatio = 0.75
         ElseIf R_5.Checked Then
-            M = 0.5
+            SellRatio = 0.5
         ElseIf R_25.Checked Then
-            M = 0.25
+            SellRatio = 0.25
         Else
             MsgBox("فضلاً حدد الخيار المطلوب", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "النظام الرقمي المتكامل")
             Exit Sub
         End If
         Dim Alist As ArrayList = DataFormat.GetLastWeekFormulas(X.SelectedValue)
-        Me.M = M * Val(Z.Text)
+        Me.M = SellRatio * Val(Z.Text)
         lbl_m.Text = Me.M
         ' Realized loss is the quantity sold × (purchase price − live price). For example, 100 ×
         ' (10 − 8) = 200.

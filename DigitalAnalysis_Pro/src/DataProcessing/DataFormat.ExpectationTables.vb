@@ -9,12 +9,12 @@ Partial Public Class DataFormat
 #Region "Expectation Tables"
 
     Public Shared Function NewExpMogh() As DataTable
-        Dim PivodDT As Data.DataView, R1DT As New Data.DataView
+        Dim PivotDT As Data.DataView, LiveDT As New Data.DataView
 
         ' Filtering a copy leaves the RowFilter of PriceData.RSTable untouched.
-        PivodDT = PriceData.RSTable.Table.Copy.DefaultView
+        PivotDT = PriceData.RSTable.Table.Copy.DefaultView
 
-        R1DT.Table = GetLiveDataFromTextFile(vbTab, Application.StartupPath & "\1.txt")
+        LiveDT.Table = GetLiveDataFromTextFile(vbTab, Application.StartupPath & "\1.txt")
 
         Dim PreviousDT As DataView = GetHistoryDataFromTextFile(",", Application.StartupPath & "\Stocks.txt", 10).DefaultView
 
@@ -37,7 +37,7 @@ Partial Public Class DataFormat
         If Reader.HasRows Then
             Dim Row As DataRow
             Dim High, Low, Close, Open, Pivot, Rng As Double
-            Dim PRi1, pri2, NextSupport As Double
+            Dim NextResistance, NextSupport As Double
 
             While Reader.Read()
 
@@ -45,9 +45,9 @@ Partial Public Class DataFormat
                 ' history, or the (0) lookups fail; one with no row in 1.txt is left out. These
                 ' shared views keep the last code's filter and sort after the loop.
                 PriceData.BasicData.RowFilter = "CodeID='" & Reader(0) & "'"
-                R1DT.RowFilter = "Code='" & Reader(0) & "'"
-                If R1DT.Count = 0 Then Continue While
-                PivodDT.RowFilter = "CodeID='" & Reader(0) & "'"
+                LiveDT.RowFilter = "Code='" & Reader(0) & "'"
+                If LiveDT.Count = 0 Then Continue While
+                PivotDT.RowFilter = "CodeID='" & Reader(0) & "'"
 
                 PriceData.MainTable.RowFilter = "ticker='" & Reader(0) & "'"
                 PriceData.MainTable.Sort = "Date Desc"
@@ -70,29 +70,28 @@ Partial Public Class DataFormat
                 End If ' سعر لا يوجد به تم التداول 
 
                 Rng = Formulas.GetRange(High, Low)
-                PRi1 = PriceData.MainTable(0).Row.Item("Close")
                 Pivot = Formulas.GetPivot(High, Low, Close)
 
-                pri2 = Round(Formulas.GetNext_R(R1DT(0).Row.Item("pr"), PivodDT(0).Row.Item("S1"), PivodDT(0).Row.Item("S2"), PivodDT(0).Row.Item("S3"), PivodDT(0).Row.Item("S4"), PivodDT(0).Row.Item("R1"), PivodDT(0).Row.Item("R2"), PivodDT(0).Row.Item("R3"), PivodDT(0).Row.Item("R4"), Pivot), 2)
+                NextResistance = Round(Formulas.GetNext_R(LiveDT(0).Row.Item("pr"), PivotDT(0).Row.Item("S1"), PivotDT(0).Row.Item("S2"), PivotDT(0).Row.Item("S3"), PivotDT(0).Row.Item("S4"), PivotDT(0).Row.Item("R1"), PivotDT(0).Row.Item("R2"), PivotDT(0).Row.Item("R3"), PivotDT(0).Row.Item("R4"), Pivot), 2)
 
-                NextSupport = Round(Formulas.GetNext_S(R1DT(0).Row.Item("pr"), PivodDT(0).Row.Item("S1"), PivodDT(0).Row.Item("S2"), PivodDT(0).Row.Item("S3"), PivodDT(0).Row.Item("S4"), PivodDT(0).Row.Item("R1"), PivodDT(0).Row.Item("R2"), PivodDT(0).Row.Item("R3"), PivodDT(0).Row.Item("R4"), Pivot), 2)
+                NextSupport = Round(Formulas.GetNext_S(LiveDT(0).Row.Item("pr"), PivotDT(0).Row.Item("S1"), PivotDT(0).Row.Item("S2"), PivotDT(0).Row.Item("S3"), PivotDT(0).Row.Item("S4"), PivotDT(0).Row.Item("R1"), PivotDT(0).Row.Item("R2"), PivotDT(0).Row.Item("R3"), PivotDT(0).Row.Item("R4"), Pivot), 2)
 
-                R1DT.RowFilter = "Code='" & Reader(0) & "'"
+                LiveDT.RowFilter = "Code='" & Reader(0) & "'"
 
                 Row = dataTable.NewRow
                 Row.Item(0) = Reader(0)
-                Row.Item(1) = PivodDT(0).Row.Item("Company")
-                Row.Item(2) = R1DT(0).Row.Item("pr")
+                Row.Item(1) = PivotDT(0).Row.Item("Company")
+                Row.Item(2) = LiveDT(0).Row.Item("pr")
                 Row.Item(3) = Reader(1)
                 ' Targets come from the procedure's price: Pr 50 gives T1 51.00 (2% up) and Stop
                 ' 48.50 (3% down).
                 Row.Item(4) = Round(Reader(1) + (Reader(1) * 0.02), 2)
                 ' T2 shows the next resistance only when it reaches the unrounded T1; otherwise it
                 ' shows a dash placeholder, so the column is String.
-                If pri2 < Reader(1) + (Reader(1) * 0.02) Then
+                If NextResistance < Reader(1) + (Reader(1) * 0.02) Then
                     Row.Item(5) = "-----"
                 Else
-                    Row.Item(5) = Round(pri2, 2)
+                    Row.Item(5) = Round(NextResistance, 2)
                 End If
                 Row.Item(6) = Round(Reader(1) - (Reader(1) * 0.03), 2)
                 Row.Item(7) = Round(NextSupport, 2)
@@ -114,7 +113,7 @@ Partial Public Class DataFormat
         ' This matches every code containing SI, not only TASI.
         StockTable.RowFilter = "Code like '%SI%'"
         Dim i As Int16
-        Dim j As Double
+        Dim Range As Double
         Dim dt As New DataTable
         dt.Columns.Add("Code", Type.GetType("System.String"))
         dt.Columns.Add("Name", Type.GetType("System.String"))
@@ -129,7 +128,7 @@ Partial Public Class DataFormat
         For i = 0 To StockTable.Count - 1
             Row = dt.NewRow
             Dim ch As Double = StockTable(i).Row.Item("pr") - StockTable(i).Row.Item("ch")
-            j = StockTable(i).Row.Item("High") - StockTable(i).Row.Item("Low")
+            Range = StockTable(i).Row.Item("High") - StockTable(i).Row.Item("Low")
             Row.Item(0) = StockTable(i).Row.Item(0)
             Row.Item(1) = StockTable(i).Row.Item(1)
             Row.Item(2) = StockTable(i).Row.Item(2) ' Price
@@ -137,10 +136,10 @@ Partial Public Class DataFormat
             ' and H4/L4 = pr ± 1.1 × range / 2. High 110, Low 100, pr 105 gives P 105, L3 102.25,
             ' H3 107.75, H4 110.5 and L4 99.5.
             Row.Item(3) = Round((CDbl(StockTable(i).Row.Item("High")) + CDbl(StockTable(i).Row.Item("Low")) + CDbl(StockTable(i).Row.Item("pr"))) / 3, 0) ' P
-            Row.Item(4) = Round(StockTable(i).Row.Item("pr") - j * 1.1 / 4, 2) ' L3
-            Row.Item(5) = Round(StockTable(i).Row.Item("pr") + j * 1.1 / 4, 2) ' H3
-            Row.Item(6) = Round(StockTable(i).Row.Item("pr") + j * 1.1 / 2, 2) ' H4
-            Row.Item(7) = Round(StockTable(i).Row.Item("pr") - j * 1.1 / 2, 2) ' L4
+            Row.Item(4) = Round(StockTable(i).Row.Item("pr") - Range * 1.1 / 4, 2) ' L3
+            Row.Item(5) = Round(StockTable(i).Row.Item("pr") + Range * 1.1 / 4, 2) ' H3
+            Row.Item(6) = Round(StockTable(i).Row.Item("pr") + Range * 1.1 / 2, 2) ' H4
+            Row.Item(7) = Round(StockTable(i).Row.Item("pr") - Range * 1.1 / 2, 2) ' L4
 
             ' A price equal to the whole-number P sets no label and leaves DT null.
             Select Case StockTable(i).Row.Item("pr")
@@ -163,18 +162,18 @@ Partial Public Class DataFormat
 
         Dim StockTable As New Data.DataView
         Dim i As Int16
-        Dim j As Double
+        Dim Pivot As Double
         StockTable.Table = GetLiveDataFromTextFile(vbTab, Application.StartupPath & "\1.txt")
         StockTable.RowFilter = "Code='TASI'"
         ' i is never assigned, so this reads the first TASI row, and at least one must exist. The
         ' pivot here is rounded to 2 places, unlike the whole number in GetTASI, so the two labels
         ' can disagree near the pivot.
-        j = Round((CDbl(StockTable(i).Row.Item("High")) + CDbl(StockTable(i).Row.Item("Low")) + CDbl(StockTable(i).Row.Item("pr"))) / 3, 2)
+        Pivot = Round((CDbl(StockTable(i).Row.Item("High")) + CDbl(StockTable(i).Row.Item("Low")) + CDbl(StockTable(i).Row.Item("pr"))) / 3, 2)
         ' A price equal to the pivot matches neither case, and the function returns Nothing.
         Select Case StockTable(i).Row.Item("pr")
-            Case Is > j
+            Case Is > Pivot
                 Return "صعود"
-            Case Is < j
+            Case Is < Pivot
                 Return "هبوط"
         End Select
 

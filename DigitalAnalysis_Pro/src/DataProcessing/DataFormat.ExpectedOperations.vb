@@ -101,7 +101,6 @@ Partial Public Class DataFormat
                     ' the smaller one.
                     tmpDr.Item(9) = GetGC(S_RD, RSTable(I).Row("CodeID"), GetL3(Price, Range), _
                                       Math.Min(RSTable(I).Row("R1"), GetH3(Price, Range)), GetL4(Price, Range), LiveDataView.Item(0).Row("buy") / LiveDataView.Item(0).Row("Sell"), LiveDataView.Item(0).Row("Vol"), BasicData.Item(0).Row("V2"))
-                    tmpDv = New DataView
                     tmpDv = GetTASI().DefaultView
                     ' C_Type values 1 to 8 pick the sector index code. Any other value leaves Tr
                     ' as DBNull. Column 8 of the index row holds the trend text that is compared.

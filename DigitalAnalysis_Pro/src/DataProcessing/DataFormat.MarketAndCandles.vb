@@ -5,12 +5,6 @@ Namespace DataProcessing
     Partial Public Class DataFormat
 
 
-#Region "--------[ Fields ]--------"
-
-#End Region
-
-
-#Region "--------[ Methods ]--------"
         Public Shared Function GetMState()
             Dim i As Short
             Dim Avg As Double
@@ -19,7 +13,7 @@ Namespace DataProcessing
             Dim dtState As New DataTable
             Dim dr As DataRow
             ' The tab-separated live file is read again on every call.
-            RT.Table = DataSource.GetLiveDataFromTextFile(ChrW(9), Windows.Forms.Application.StartupPath & "\1.txt")
+            RT.Table = DataSource.GetLiveDataFromTextFile(vbTab, Windows.Forms.Application.StartupPath & "\1.txt")
             ' Rows are filled by index, so the order of these Add calls fixes what dr(0) to dr(11)
             ' mean.
             dtState.Columns.Add("CodeID", GetType(String))
@@ -173,7 +167,7 @@ Namespace DataProcessing
             Dim RT As New DataView
             Dim i As Short
 
-            RT.Table = DataSource.GetLiveDataFromTextFile(ChrW(9), Windows.Forms.Application.StartupPath & "\1.txt")
+            RT.Table = DataSource.GetLiveDataFromTextFile(vbTab, Windows.Forms.Application.StartupPath & "\1.txt")
             JPCandles.Columns.Add("CodeID", GetType(String))
             JPCandles.Columns.Add("Company", GetType(String))
             JPCandles.Columns.Add("CandleName", GetType(String))
@@ -232,7 +226,7 @@ Namespace DataProcessing
             Monitoring_DT.Columns.Add("O", GetType(Double))
 
 
-            RT.Table = DataSource.GetLiveDataFromTextFile(ChrW(9), Windows.Forms.Application.StartupPath & "\1.txt")
+            RT.Table = DataSource.GetLiveDataFromTextFile(vbTab, Windows.Forms.Application.StartupPath & "\1.txt")
 
             For i = 0 To PriceData.RSTable.Count - 1
                 If PriceData.RSTable(i).Row("CodeID") <> "TASI" Then
@@ -333,7 +327,6 @@ Namespace DataProcessing
                     Return "ممتاز"
             End Select
         End Function
-#End Region
 
 
     End Class

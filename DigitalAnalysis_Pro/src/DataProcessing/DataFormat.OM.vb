@@ -46,7 +46,7 @@ Partial Public Class DataFormat
         ' The Short counter caps the loop at 32767 stocks.
         For i As Short = 0 To PriceData.RSTable.Count - 1
 
-            Dim rang As Double = 0.0, avr As Double = 0.0, row As DataRow = OM.NewRow()
+            Dim rang As Double = 0.0, row As DataRow = OM.NewRow()
 
 
             row(0) = PriceData.RSTable(i).Row("CodeID")
@@ -88,9 +88,8 @@ Partial Public Class DataFormat
             ' Mean daily range over the whole filtered history. For example, ranges of 2, 3 and 4
             ' give 3. An empty history divides by zero.
             Dim tAvr As Double = rang / PriceData.MainTable.Count
-            avr = tAvr
 
-            row(2) = avr
+            row(2) = tAvr
 
             ' L3+2 = close - 0.55 × range + 2. For example, close 50, high 52 and low 48 give
             ' 49.8.

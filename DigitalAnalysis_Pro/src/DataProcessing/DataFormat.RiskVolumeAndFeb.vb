@@ -103,15 +103,15 @@ Partial Public Class DataFormat
 
         Next
 
-        Dim IsTrue As Boolean
-        IsTrue = True
+        Dim NoBuy As Boolean
+        NoBuy = True
         Dim j As Short
         For j = 0 To ResTable.Rows.Count - 1
             If ResTable.Rows(j).Item(3) = "شراء" Then
-                IsTrue = False
+                NoBuy = False
             End If
         Next
-        If IsTrue Then
+        If NoBuy Then
         End If
 
         Return ResTable
@@ -128,7 +128,7 @@ Partial Public Class DataFormat
         Dim Open, Close, D3, D4, Range As Double
 
         Dim VolArr As New ArrayList
-        Dim TempVar As Object
+        Dim VolRange As Object
         Dim Max, Min, Vol, P As Double
 
         Dim MidVol, Vol3x, Vol4x, Vol4, VolH3, VolH4, ReferenVol, ReVol As Double
@@ -180,15 +180,15 @@ Partial Public Class DataFormat
                 VolArr.Sort()
                 Max = VolArr(VolArr.Count - 1)
                 Min = VolArr(0)
-                TempVar = Max - Min
+                VolRange = Max - Min
 
                 ' Bands sit around the last loaded volume at 27.5% and 55% of the volume range.
                 ' With Vol4=1000 and a range of 400, they are 890 and 780 below and 1110 and 1220
                 ' above.
-                Vol4x = Vol4 - TempVar * 1.1 / 4
-                Vol3x = Vol4 - TempVar * 1.1 / 2
-                VolH3 = Vol4 + TempVar * 1.1 / 4
-                VolH4 = Vol4 + TempVar * 1.1 / 2
+                Vol4x = Vol4 - VolRange * 1.1 / 4
+                Vol3x = Vol4 - VolRange * 1.1 / 2
+                VolH3 = Vol4 + VolRange * 1.1 / 4
+                VolH4 = Vol4 + VolRange * 1.1 / 2
                 ReVol = LiveDataView(0).Row("Rvol")
                 For j = 0 To VolArr.Count - 1
                     MidVol = MidVol + VolArr(j)
@@ -251,7 +251,7 @@ Partial Public Class DataFormat
     ''' </summary>
     Public Shared Function Feb(ByVal NumDay As Integer) As DataTable
         Dim LiveDataView As New DataView
-        Dim HisDateaView As DataView
+        Dim HisDataView As DataView
         Dim NewRow As DataRow
         Dim ResTable As DataTable
         Dim VolArr As New ArrayList
@@ -259,7 +259,7 @@ Partial Public Class DataFormat
         Dim MidVol, Vol3x, Vol4x As Double
 
         LiveDataView.Table = DataSource.GetLiveDataFromTextFile(vbTab, Application.StartupPath & "\1.txt")
-        HisDateaView = DataSource.GetHistoryDataFromTextFile(",", Application.StartupPath & "\Stocks.txt", NumDay).DefaultView
+        HisDataView = DataSource.GetHistoryDataFromTextFile(",", Application.StartupPath & "\Stocks.txt", NumDay).DefaultView
 
         ResTable = New DataTable
 
@@ -293,17 +293,17 @@ Partial Public Class DataFormat
 
             LiveDataView.RowFilter = "Code='" & PriceData.RSTable(i).Row("CodeID") & "'"
 
-            Dim ThePrice, TheLow, TheHigh As Double
+            Dim TheHigh, TheLow As Double
             Dim TheDateH, TheDateL As String
-            HisDateaView.RowFilter = "ticker='" & PriceData.RSTable(i).Row("CodeID") & "'"
+            HisDataView.RowFilter = "ticker='" & PriceData.RSTable(i).Row("CodeID") & "'"
             ' Ascending sort, so the last row carries the highest high and its date.
-            HisDateaView.Sort = "high"
-            ThePrice = HisDateaView(HisDateaView.Count - 1).Row("high")
-            TheDateH = HisDateaView(HisDateaView.Count - 1).Row("date")
+            HisDataView.Sort = "high"
+            TheHigh = HisDataView(HisDataView.Count - 1).Row("high")
+            TheDateH = HisDataView(HisDataView.Count - 1).Row("date")
 
-            HisDateaView.Sort = "low"
-            TheLow = HisDateaView(0).Row("low")
-            TheDateL = HisDateaView(0).Row("date")
+            HisDataView.Sort = "low"
+            TheLow = HisDataView(0).Row("low")
+            TheDateL = HisDataView(0).Row("date")
 
             NewRow.Item(0) = PriceData.RSTable(i).Row("CodeID")
             NewRow.Item(1) = PriceData.RSTable(i).Row("Company")
@@ -314,18 +314,18 @@ Partial Public Class DataFormat
             ' up from the low and column 0 holds the high.
             If TheDateH > TheDateL Then
                 NewRow.Item(3) = TheLow
-                NewRow.Item(4) = Math.Round(ThePrice + (ThePrice - TheLow) * 0.236, 2)
-                NewRow.Item(5) = Math.Round(ThePrice + (ThePrice - TheLow) * 0.382, 2)
-                NewRow.Item(6) = Math.Round(ThePrice + (ThePrice - TheLow) * 0.5, 2)
-                NewRow.Item(7) = Math.Round(ThePrice + (ThePrice - TheLow) * 0.618, 2)
-                NewRow.Item(8) = Math.Round(ThePrice + (ThePrice - TheLow) * 0.764, 2)
+                NewRow.Item(4) = Math.Round(TheHigh + (TheHigh - TheLow) * 0.236, 2)
+                NewRow.Item(5) = Math.Round(TheHigh + (TheHigh - TheLow) * 0.382, 2)
+                NewRow.Item(6) = Math.Round(TheHigh + (TheHigh - TheLow) * 0.5, 2)
+                NewRow.Item(7) = Math.Round(TheHigh + (TheHigh - TheLow) * 0.618, 2)
+                NewRow.Item(8) = Math.Round(TheHigh + (TheHigh - TheLow) * 0.764, 2)
             Else
-                NewRow.Item(3) = ThePrice
-                NewRow.Item(4) = Math.Round(TheLow + (ThePrice - TheLow) * 0.236, 2)
-                NewRow.Item(5) = Math.Round(TheLow + (ThePrice - TheLow) * 0.382, 2)
-                NewRow.Item(6) = Math.Round(TheLow + (ThePrice - TheLow) * 0.5, 2)
-                NewRow.Item(7) = Math.Round(TheLow + (ThePrice - TheLow) * 0.618, 2)
-                NewRow.Item(8) = Math.Round(TheLow + (ThePrice - TheLow) * 0.764, 2)
+                NewRow.Item(3) = TheHigh
+                NewRow.Item(4) = Math.Round(TheLow + (TheHigh - TheLow) * 0.236, 2)
+                NewRow.Item(5) = Math.Round(TheLow + (TheHigh - TheLow) * 0.382, 2)
+                NewRow.Item(6) = Math.Round(TheLow + (TheHigh - TheLow) * 0.5, 2)
+                NewRow.Item(7) = Math.Round(TheLow + (TheHigh - TheLow) * 0.618, 2)
+                NewRow.Item(8) = Math.Round(TheLow + (TheHigh - TheLow) * 0.764, 2)
             End If
             ResTable.Rows.Add(NewRow)
         Next

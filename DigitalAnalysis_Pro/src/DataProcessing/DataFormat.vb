@@ -7,7 +7,6 @@ Namespace DataProcessing
 Partial Public Class DataFormat
     Public Shared TASITr As Boolean
 
-    ' Methods 
     Public Shared Function GetResistanceAndSupportTable(MyStocks As Boolean) As DataTable
         Dim DataView2 As New DataView
         Dim dv1 As New DataView
@@ -168,8 +167,8 @@ Partial Public Class DataFormat
         Dim High_ As Double
         Dim Low_ As Double
         Dim Open_ As Double
-        Dim result As Object
-        Dim result2 As Object
+        Dim Next_S As Object
+        Dim Next_R As Object
         Dim X As Single
         For K = 0 To PriceData.RSTable.Count - 1
             PriceData.MainTable.RowFilter = "ticker='" & PriceData.RSTable.Item(K).Row.Item("CodeID") & "'"
@@ -236,21 +235,21 @@ Partial Public Class DataFormat
             ' AVG accumulates across stocks, so it has to be reset here.
             AVG = 0
             R.Item(5) = PriceData.RSTable.Item(K).Row.Item("MainDayTrend")
-            result = Formulas.GetNext_S(DataView1.Item(0).Row.Item("pr"), PriceData.RSTable.Item(K).Row.Item("S1"), PriceData.RSTable.Item(K).Row.Item("S2"), PriceData.RSTable.Item(K).Row.Item("S3"), PriceData.RSTable.Item(K).Row.Item("S4"), PriceData.RSTable.Item(K).Row.Item("R1"), PriceData.RSTable.Item(K).Row.Item("R2"), PriceData.RSTable.Item(K).Row.Item("R3"), PriceData.RSTable.Item(K).Row.Item("R4"), PriceData.RSTable.Item(K).Row.Item("P"))
-            If result.GetType.ToString = "System.String" Then
-                R.Item(7) = result
+            Next_S = Formulas.GetNext_S(DataView1.Item(0).Row.Item("pr"), PriceData.RSTable.Item(K).Row.Item("S1"), PriceData.RSTable.Item(K).Row.Item("S2"), PriceData.RSTable.Item(K).Row.Item("S3"), PriceData.RSTable.Item(K).Row.Item("S4"), PriceData.RSTable.Item(K).Row.Item("R1"), PriceData.RSTable.Item(K).Row.Item("R2"), PriceData.RSTable.Item(K).Row.Item("R3"), PriceData.RSTable.Item(K).Row.Item("R4"), PriceData.RSTable.Item(K).Row.Item("P"))
+            If Next_S.GetType.ToString = "System.String" Then
+                R.Item(7) = Next_S
             Else
-                R.Item(7) = Math.Round(CDbl(result), 2)
+                R.Item(7) = Math.Round(CDbl(Next_S), 2)
             End If
 
 
-            result2 = Formulas.GetNext_R(DataView1.Item(0).Row.Item("pr"), PriceData.RSTable.Item(K).Row.Item("S1"), PriceData.RSTable.Item(K).Row.Item("S2"), PriceData.RSTable.Item(K).Row.Item("S3"), PriceData.RSTable.Item(K).Row.Item("S4"), PriceData.RSTable.Item(K).Row.Item("R1"), PriceData.RSTable.Item(K).Row.Item("R2"), PriceData.RSTable.Item(K).Row.Item("R3"), PriceData.RSTable.Item(K).Row.Item("R4"), PriceData.RSTable.Item(K).Row.Item("P"))
+            Next_R = Formulas.GetNext_R(DataView1.Item(0).Row.Item("pr"), PriceData.RSTable.Item(K).Row.Item("S1"), PriceData.RSTable.Item(K).Row.Item("S2"), PriceData.RSTable.Item(K).Row.Item("S3"), PriceData.RSTable.Item(K).Row.Item("S4"), PriceData.RSTable.Item(K).Row.Item("R1"), PriceData.RSTable.Item(K).Row.Item("R2"), PriceData.RSTable.Item(K).Row.Item("R3"), PriceData.RSTable.Item(K).Row.Item("R4"), PriceData.RSTable.Item(K).Row.Item("P"))
 
 
-            If result2.GetType.ToString = "System.String" Then
-                R.Item(8) = result2
+            If Next_R.GetType.ToString = "System.String" Then
+                R.Item(8) = Next_R
             Else
-                R.Item(8) = Math.Round(CDbl(result2), 2)
+                R.Item(8) = Math.Round(CDbl(Next_R), 2)
             End If
 
 

@@ -4,10 +4,6 @@ Imports System.Globalization
 Namespace DataProcessing
 Public Class DataSource
 
-    Public Sub New()
-        MyBase.New()
-    End Sub
-
     ''' <summary>
     ''' The first line is the header. Its names lose &lt; and &gt;, and a blank name becomes temp
     ''' plus its position. Only columns 13 and 14 are Double.
@@ -73,7 +69,7 @@ Public Class DataSource
         Dim dtTemp As New DataTable
         Dim strfn() As String = strFilePath.Split("\")
         Dim str As String = strfn(strfn.Length - 1)
-        Dim aa As String
+        Dim Cutoff As String
         dsTemp.DataSetName = "StockPrice"
         dsTemp.Namespace = "Tadawl"
         dsTemp.Tables.Add("HistoryPrice")
@@ -95,7 +91,7 @@ Public Class DataSource
                 iCntc += 1
             Next
             If str = "Stocks.txt" Then
-                aa = DateCondition.GetDate(Numday)
+                Cutoff = DateCondition.GetDate(Numday)
             End If
             dtTemp = dsTemp.Tables(0)
             While oSR.Peek > -1
@@ -105,11 +101,11 @@ Public Class DataSource
                         If iCnt = 2 Then
                             ' This is a text comparison, so dates must be fixed-width with the
                             ' year first for text order to match date order.
-                            If colValue < aa Then
+                            If colValue < Cutoff Then
                                 ' Resetting iCnt and jumping past Rows.Add discards the partly
                                 ' filled row, so the next line starts at column 0.
                                 iCnt = 0
-                                GoTo GG
+                                GoTo NextLine
                             End If
                         End If
                     End If
@@ -118,7 +114,7 @@ Public Class DataSource
                 Next
                 iCnt = 0
                 dtTemp.Rows.Add(drTemp)
-GG:
+NextLine:
             End While
             oSR.Close()
             Return dsTemp.Tables(0)
@@ -147,7 +143,7 @@ GG:
         Dim lastDateNumCandle As Int16
         Dim strfn() As String = strFilePath.Split("\")
         Dim str As String = strfn(strfn.Length - 1)
-        Dim aa As String
+        Dim Cutoff As String
         dsTemp.DataSetName = "StockPrice"
         dsTemp.Namespace = "Tadawl"
         dsTemp.Tables.Add("HistoryPrice")
@@ -165,7 +161,7 @@ GG:
             End Select
             iCntc += 1
         Next
-        aa = DateCondition.GetDate(Numday)
+        Cutoff = DateCondition.GetDate(Numday)
         dtTemp = dsTemp.Tables(0)
         While oSR.Peek > -1
             drTemp = dtTemp.NewRow
@@ -174,14 +170,14 @@ GG:
                 If iCnt = 0 Then
                     If colValue <> "TASI" Then
                         iCnt = 0
-                        GoTo GG
+                        GoTo NextLine
                     End If
                 End If
 
                 If iCnt = 2 Then
-                    If colValue < aa Then
+                    If colValue < Cutoff Then
                         iCnt = 0
-                        GoTo GG
+                        GoTo NextLine
                     End If
                 End If
 
@@ -190,7 +186,7 @@ GG:
             Next
             iCnt = 0
             dtTemp.Rows.Add(drTemp)
-GG:
+NextLine:
         End While
         Finally
             oSR.Close()
@@ -219,7 +215,7 @@ GG:
         Dim dtTemp As New DataTable
         Dim strfn() As String = strFilePath.Split("\")
         Dim str As String = strfn(strfn.Length - 1)
-        Dim aa As String
+        Dim Cutoff As String
         dsTemp.DataSetName = "StockPrice"
         dsTemp.Namespace = "Tadawl"
         dsTemp.Tables.Add("HistoryPrice")
@@ -241,7 +237,7 @@ GG:
                 iCntc += 1
             Next
             If str = "Stocks.txt" Then
-                aa = ConvertDate(CDate(LastWeekDate.ToShortDateString))
+                Cutoff = ConvertDate(CDate(LastWeekDate.ToShortDateString))
             End If
             dtTemp = dsTemp.Tables(0)
             While oSR.Peek > -1
@@ -249,9 +245,9 @@ GG:
                 For Each colValue As String In oSR.ReadLine.Split(strDelimiter)
                     If str = "Stocks.txt" Then
                         If iCnt = 2 Then
-                            If colValue < aa Then
+                            If colValue < Cutoff Then
                                 iCnt = 0
-                                GoTo GG
+                                GoTo NextLine
                             End If
                         End If
                     End If
@@ -260,7 +256,7 @@ GG:
                 Next
                 iCnt = 0
                 dtTemp.Rows.Add(drTemp)
-GG:
+NextLine:
             End While
             oSR.Close()
             Return dsTemp.Tables(0)
