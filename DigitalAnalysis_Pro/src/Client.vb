@@ -233,8 +233,7 @@ Public Class Client
         Cmd.CommandType = CommandType.StoredProcedure
         Cmd.Parameters.Add("@UserID", UserID)
         Cnn.Open()
-        Dim R As SqlDataReader = Cmd.ExecuteReader(CommandBehavior.CloseConnection)
-        Return R
+        Return Cmd.ExecuteReader(CommandBehavior.CloseConnection)
     End Function
     Public Shared Function GetMsgHistory() As DataTable
         Dim Cnn As New SqlClient.SqlConnection(ConnectionString)

@@ -5,7 +5,7 @@ Public Class GetHistoryData
 
     Dim SecStop As Date
 
-    Dim IsDownlaoded As Boolean
+    Dim IsDownloaded As Boolean
 
     ''' <summary>
     ''' Show and DoEvents let the window paint before the download runs on the UI thread. If the
@@ -18,7 +18,7 @@ Public Class GetHistoryData
         Application.DoEvents()
         StartDownLoad()
 
-        If IsDownlaoded = True Then
+        If IsDownloaded = True Then
             Me.Close()
         End If
     End Sub
@@ -41,26 +41,26 @@ Public Class GetHistoryData
                 ' a missing file. A size equal to the server's counts as already complete.
                 If FF.Length <> SizeFile Then
                     Dim AArr() As String = GetRestartIndex(SizeFile, FF.Length)
-                    IsDownlaoded = GetUpdateFile(SizeFile, CLng(AArr(0)), CShort(AArr(1)), CLng(AArr(2)))
+                    IsDownloaded = GetUpdateFile(SizeFile, CLng(AArr(0)), CShort(AArr(1)), CLng(AArr(2)))
                 Else
-                    IsDownlaoded = True
+                    IsDownloaded = True
                 End If
             ElseIf FFtxt.Exists = False Then
                 ' A fresh download passes -1 as the record and zero offsets.
-                IsDownlaoded = GetUpdateFile(SizeFile, 0, -1, 0)
+                IsDownloaded = GetUpdateFile(SizeFile, 0, -1, 0)
             Else
                 If DataProcessing.DataSource.CheckHistoryDataFromTextFile = False Then
-                    IsDownlaoded = GetUpdateFile(SizeFile, 0, -1, 0)
+                    IsDownloaded = GetUpdateFile(SizeFile, 0, -1, 0)
                 Else
-                    IsDownlaoded = True
+                    IsDownloaded = True
                     If IsHistoryFileDownloaded(SessionUserID) = False Then
-                        IsDownlaoded = GetUpdateFile(SizeFile, 0, -1, 0)
+                        IsDownloaded = GetUpdateFile(SizeFile, 0, -1, 0)
                     End If
                 End If
             End If
 
             ' The user is marked as served only after the archive unpacks successfully.
-            If IsDownlaoded = True Then
+            If IsDownloaded = True Then
                 Dim ok As Boolean = UnZipFile("Data.zip")
                 If ok = True Then
                     SetHisDownloadedToUser(SessionUserID)
@@ -151,12 +151,12 @@ Public Class GetHistoryData
                     FromSize += RSize
                     size = objReader.GetBytes(1, FromSize, buffer, 0, RSize)
                     Me.ProgressBar1.Value = Pos
-                    If Pos * 50 < 1024 Then
-                        Me.lbl_ProValue.Text = Pos * 50 & " Bytes"
-                    ElseIf (Pos * 50) < 1048576 Then
-                        Me.lbl_ProValue.Text = Math.Round((Pos * 50) / 1024, 2) & " KB"
-                    ElseIf Pos * 50 > 1048576 Then
-                        Me.lbl_ProValue.Text = Math.Round((Pos * 50) / 1048576, 2) & " MB"
+                    If Pos * RSize < 1024 Then
+                        Me.lbl_ProValue.Text = Pos * RSize & " Bytes"
+                    ElseIf (Pos * RSize) < 1048576 Then
+                        Me.lbl_ProValue.Text = Math.Round((Pos * RSize) / 1024, 2) & " KB"
+                    ElseIf Pos * RSize > 1048576 Then
+                        Me.lbl_ProValue.Text = Math.Round((Pos * RSize) / 1048576, 2) & " MB"
                     End If
                     Application.DoEvents()
                     Pos += 1
@@ -174,7 +174,7 @@ Public Class GetHistoryData
             Me.lbl_ProValue.Visible = False
             objReader.Close()
             SqlConn.Close()
-            IsDownlaoded = True ' Mono raises Closed within Close, before the caller stores the result
+            IsDownloaded = True ' Mono raises Closed within Close, before the caller stores the result
             Me.Close()
             Return True
         Catch SQlEx As SqlException
@@ -204,14 +204,14 @@ Public Class GetHistoryData
             Exit Function
         End Try
     End Function
-    Dim i As Short = 30
+    Dim SecondsLeft As Short = 30
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        i -= 1
-        Me.Label1.Text = "  اعادة الإتصال بالخادم لتحميل ملف البيانات التاريخية   " & i
+        SecondsLeft -= 1
+        Me.Label1.Text = "  اعادة الإتصال بالخادم لتحميل ملف البيانات التاريخية   " & SecondsLeft
         ' Matching on long-time strings fires the retry only when the clock second equals SecStop.
         ' The counter only drives the label.
         If Date.Now.ToLongTimeString = SecStop.ToLongTimeString Then
-            i = 30
+            SecondsLeft = 30
             Me.Timer1.Enabled = False
             Me.Timer1.Dispose()
             SecStop = Date.Now
@@ -223,7 +223,7 @@ Public Class GetHistoryData
     ''' Closing before the data has downloaded ends the whole application.
     ''' </summary>
     Private Sub GetHistoryData_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
-        If IsDownlaoded = False Then
+        If IsDownloaded = False Then
             End
         End If
     End Sub

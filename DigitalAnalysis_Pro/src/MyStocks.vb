@@ -25,9 +25,9 @@ Public Class MyStocks
 
         Dim ShortCount, i As Short
         Dim MyListItem As New ListItem
-        Dim LUserList As New ListItem
+        Dim LItem As New ListItem
         Dim dsMyStocks As DataSet
-        Dim RUserList As New ListItem
+        Dim RItem As New ListItem
 
         Try
             dsMyStocks = New DataSet
@@ -45,13 +45,13 @@ Public Class MyStocks
             Next
 
             For ShortCount = 0 To RUsersList.Items.Count - 1
-                RUserList = CType(RUsersList.Items(ShortCount), ListItem)
+                RItem = CType(RUsersList.Items(ShortCount), ListItem)
                 ' The For bound is worked out once, so the loop must stop right after RemoveAt, or
                 ' it would read past the shortened list. Only the first entry with a matching ID
                 ' is removed.
                 For i = 0 To LUsersList.Items.Count - 1
-                    LUserList = CType(LUsersList.Items(i), ListItem)
-                    If RUserList.ID = LUserList.ID Then
+                    LItem = CType(LUsersList.Items(i), ListItem)
+                    If RItem.ID = LItem.ID Then
                         LUsersList.Items.RemoveAt(i)
                         Exit For
                     End If
@@ -162,7 +162,6 @@ Public Class MyStocks
 
         Dim dsBasicData As New DataSet
         Dim dsMyStocks As New DataSet
-        Dim myTable As New DataTable
         Dim myRow As DataRow
         dsBasicData.ReadXml(Application.StartupPath & "\BasicData.Xml", XmlReadMode.Auto)
 

@@ -107,9 +107,7 @@ Partial Public Class StockFrm
         Dim outbyte(BuffSize - 1) As Byte
         Dim retval As Long
         Dim folderPath As String
-        Dim pubID As String
         folderPath = Application.StartupPath
-        pubID = ""
         Dim RemoteData As New SqlConnection(Client.ConnectionString)
         Dim myCmd As New SqlCommand("GetLiveFileUpdate", RemoteData)
         Dim startIndex As Long = 0
@@ -134,7 +132,6 @@ Partial Public Class StockFrm
                 retval = reader.GetBytes(0, startIndex, outbyte, 0, BuffSize)
 
                 ' Continue reading and writing while there are bytes beyond the size of the buffer.
-                Dim i As Integer = 0
                 ' A full 20-byte read means more data may follow; a short read ends the loop. A
                 ' 45-byte blob gives reads of 20, 20 and 5, so two full writes and a final write
                 ' of 5. A 40-byte blob ends with a read of 0, and the final write is empty.
@@ -147,7 +144,6 @@ Partial Public Class StockFrm
                     retval = reader.GetBytes(0, startIndex, outbyte, 0, BuffSize)
                     Application.DoEvents()
 
-                    i = i + 1
                 End While
                 outfile.Write(outbyte, 0, retval)
                 outfile.Flush()
@@ -159,7 +155,6 @@ Partial Public Class StockFrm
             reader = Nothing
             RemoteData.Close()
             RemoteData = Nothing
-            Dim zFilePath As String = Application.StartupPath & "\1.zip"
             ' The zip is deleted only when unzipping reports success; otherwise it stays until the
             ' next fetch overwrites it.
             If (Client.UnZipFile("1.zip")) Then

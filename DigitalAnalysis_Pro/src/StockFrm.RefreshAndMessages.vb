@@ -6,10 +6,6 @@ Imports System.IO
 Partial Public Class StockFrm
     Inherits System.Windows.Forms.Form
 
-#Region "Global Variables"
-
-#End Region
-
 #Region "Global Functions"
 
 #Region "Refresh Data"
@@ -276,7 +272,7 @@ Partial Public Class StockFrm
             ' shown.
             If Not Msgtxt = "" Then
                 If CheckBox1.Checked = False Then
-                    MessageBox.Show(MsgTitle & vbNewLine & vbNewLine & Msgtxt & vbNewLine & vbNewLine & "=====================================================================================" & vbNewLine & "لا تُعبر هذه الرسالة عن قراءات النظام الرقمي وانما هي آراء محللين وخبراء ومن لا يرغب في استقبالها بالامكان تعطيلها من القائمة اليمنى", " فريق النظام الرقمي المتكامل", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, CType(MessageBoxOptions.RtlReading, MessageBoxOptions))
+                    MessageBox.Show(MsgTitle & vbNewLine & vbNewLine & Msgtxt & vbNewLine & vbNewLine & "=====================================================================================" & vbNewLine & "لا تُعبر هذه الرسالة عن قراءات النظام الرقمي وانما هي آراء محللين وخبراء ومن لا يرغب في استقبالها بالامكان تعطيلها من القائمة اليمنى", " فريق النظام الرقمي المتكامل", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, MessageBoxOptions.RtlReading)
                 End If
             End If
 
@@ -321,7 +317,6 @@ Partial Public Class StockFrm
         Else
             LinkLabel12.Enabled = True
         End If
-        Dim BDCode As Integer = 173
         Dim sw As StreamWriter
         Try
             ' The setting is written as "True" or "False", replacing the file each time. The event
