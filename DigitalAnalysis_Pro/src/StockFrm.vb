@@ -1,6 +1,6 @@
 Imports System.Drawing.Printing
 Imports System.Data.SqlClient
-Imports CLsys
+Imports CLSys
 
 Partial Public Class StockFrm
     Inherits System.Windows.Forms.Form

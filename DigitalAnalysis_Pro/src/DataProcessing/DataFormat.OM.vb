@@ -68,7 +68,7 @@ Partial Public Class DataFormat
             Dim dblPR_C As Double
             ' On a flat bar (high = low), the previous day is merged in to get a usable range, and
             ' 20 is added to SS later, when the ticker has a previous day.
-            If high = low AndAlso PriceData.MainTable.Count > 1 Then '当前高价与低价相等
+            If high = low AndAlso PriceData.MainTable.Count > 1 Then ' the current high equals the low
                 high = Math.Max(PriceData.MainTable(1).Row("high"), PriceData.MainTable(0).Row("high"))
                 low = Math.Min(PriceData.MainTable(1).Row("low"), PriceData.MainTable(0).Row("low"))
                 Open = PriceData.MainTable(1).Row("Open")
@@ -114,7 +114,7 @@ Partial Public Class DataFormat
             Upper7 = Upper6 + Upper6 * 0.1
             Upper8 = Upper6 - Upper6 * 0.1
 
-            'hh'止盈 Q3
+            'hh' take-profit Q3
             a1 = tAvr + Upper6
             ' Q3 is the smallest of a1 and its distances to R1–R4, H3 and H4.
             l1 = Math.Abs(a1 - PriceData.RSTable(i).Row("R1"))
@@ -135,7 +135,7 @@ Partial Public Class DataFormat
             Q3 = SubList(0)
             SubList.Clear()
 
-            'll'止盈 q3Low
+            'll' take-profit q3Low
             a2 = Upper6 - tAvr
 
             s1 = Math.Abs(a2 - PriceData.RSTable(i).Row("S1"))
