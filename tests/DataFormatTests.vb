@@ -6,9 +6,9 @@ Imports Xunit
 ''' <summary>
 ''' The analysis tables, computed from the price files that the server stand-in serves: Stocks.txt
 ''' (TASI, 2001 and 3001 with the five sessions 10-16 March 2008, 1001 with eleven from 1 March),
-''' 1.txt (TASI, the eight sector
-''' indexes and the three stocks) and the BasicData.Xml that ships with the program. The server's
-''' date is Monday 17 March 2008, the market open (EndDay False), as StockFrm sets them.
+''' 1.txt (TASI, the eight sector indexes and the three stocks) and the BasicData.Xml that ships
+''' with the program. The server's date is Monday 17 March 2008, the market open (EndDay False),
+''' as StockFrm sets them.
 ''' Latest bars (open, high, low, close): 1001 24.2 26 23.6 25.5; 2001 37.9 39.2 37.6 37.7;
 ''' 3001 49.4 51 49 50. Live (pr, ch): 1001 26 0.5; 2001 37.4 -0.3; 3001 43.5 -6.5.
 ''' </summary>

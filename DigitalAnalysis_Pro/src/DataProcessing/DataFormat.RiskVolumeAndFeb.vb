@@ -1,4 +1,3 @@
-
 Namespace DataProcessing
 Partial Public Class DataFormat
 #Region "P Functions"
